@@ -79,7 +79,7 @@ Partial Public Class Form1
 
             ' Passing exfilesversion makes the page include the Version elements that
             ' downloadversions reads.
-            Dim xxourint = xrouter.GetNextSearchPage(irauth, False, getheaders, False, False, exfilesversion)
+            Dim xxourint As XmlElement = xrouter.GetNextSearchPage(irauth, False, getheaders, False, False, exfilesversion)
             If xxourint.GetAttribute("success") = "true" Then
                 ' Stored uppercased, so it can be compared with "TRUE".
                 exlastpage = xxourint.GetAttribute("LastPage").ToUpper
@@ -401,7 +401,7 @@ Partial Public Class Form1
                             End If
                         End If
                         currentsavefolder = removedoublepaces1(currentsavefolder)
-                        Dim ffmsc = irrouter.GetDocument(irauth, tpath, True, False, False, exfilesversion)
+                        Dim ffmsc As XmlElement = irrouter.GetDocument(irauth, tpath, True, False, False, exfilesversion)
                         If ffmsc.GetAttribute("success") = "true" Then
                             Dim ffmsc1 As XmlElement = ffmsc.FirstChild
 
