@@ -282,7 +282,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Export Nav"
-    Private Sub exrefreshbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub exrefreshbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exrefreshbut.Click
         Dim currentnode = emaintree.SelectedNode
         If currentnode Is Nothing = False Then
             currentnode.Nodes.Clear()

@@ -398,7 +398,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub refreshbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub refreshbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refreshbut.Click
 
         Dim slctnode As TreeNode = iirnav.SelectedNode
         If slctnode Is Nothing Then
