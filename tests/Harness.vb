@@ -77,12 +77,24 @@ Public Class Harness
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
+    ' The file that the next file dialog picks; Nothing cancels it.
+    Public NextFile As String
+
     Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        Const flags = BindingFlags.NonPublic Or BindingFlags.Instance
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
-                Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
                 f.DialogResult = DialogResult.OK
                 f.Close()
+            ElseIf f.GetType().Name = "DialogForm" Then
+                For Each dialog In {Form.iiopenfiles, Form.tfopenfile1}
+                    If GetType(FileDialog).GetField("form", flags).GetValue(dialog) Is f Then
+                        CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), Control).Text = NextFile
+                        CType(GetType(FileDialog).GetField(If(NextFile Is Nothing, "cancelButton", "openSaveButton"), flags).GetValue(dialog), Button).PerformClick()
+                        NextFile = Nothing
+                    End If
+                Next
             End If
         Next
     End Sub
