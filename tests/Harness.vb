@@ -117,6 +117,22 @@ Public Class Harness
         Pump()
     End Sub
 
+    ' Waits until none of the program's background workers is busy and their completions ran.
+    Public Sub WaitIdle(Optional ByVal what As String = "the program's workers")
+        Dim workers = GetType(Form1).GetFields(BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).
+            Where(Function(f) f.FieldType Is GetType(ComponentModel.BackgroundWorker)).
+            Select(Function(f) CType(f.GetValue(Form), ComponentModel.BackgroundWorker)).ToList()
+        For i = 1 To 3
+            WaitFor(Function() workers.All(Function(w) w Is Nothing OrElse Not w.IsBusy), what)
+        Next
+    End Sub
+
+    ' Selects a node as a click would, and lets what it starts finish.
+    Public Sub SelectNode(ByVal tree As TreeView, ByVal node As TreeNode)
+        tree.SelectedNode = node
+        WaitIdle("loading " & node.Text)
+    End Sub
+
     ' Export login by the button, as a person would.
     Public Sub ExportLogin()
         Form.eurls.Text = Server.Url
