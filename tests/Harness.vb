@@ -60,6 +60,10 @@ Public Class Harness
                     watcher = New Timer With {.Interval = 50}
                     AddHandler watcher.Tick, AddressOf AnswerMessageBoxes
                     watcher.Start()
+                    ' Mono posts to one static control made on the first UI thread; aim it at this thread.
+                    Dim invoker As New Control()
+                    invoker.CreateControl()
+                    GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, invoker)
                     Form = New Form1()
                     Form.Show()
                     Pump()
