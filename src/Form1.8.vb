@@ -493,7 +493,7 @@ Partial Public Class Form1
     End Sub
 
 #Region "Export Users"
-    Private Sub exportusers_Click(sender As Object, e As EventArgs)
+    Private Sub exportusers_Click(sender As Object, e As EventArgs) Handles exportusers.Click
         exsaveloc = ""
         exsaveloc = Me.esaveloc.Text
         If exsaveloc = "" Then
@@ -601,7 +601,7 @@ Partial Public Class Form1
     End Function
 #End Region
 #Region "Import Users"
-    Private Sub importuser1_Click(sender As Object, e As EventArgs)
+    Private Sub importuser1_Click(sender As Object, e As EventArgs) Handles importuser1.Click
         Dim tfileUpload As String
         tfileUpload = iiopenfiles.FileName
         Dim tfileupload11 As String = My.Computer.FileSystem.GetName(tfileUpload).ToLower()
