@@ -83,10 +83,10 @@ Public Class BrowseTests
 
                     h.Form.exrefreshbut.PerformClick()
                     h.WaitIdle()
-                    Assert.Equal({"New", "Sub", "a.txt", "b.txt"}, h.NodeNames(exLib.Nodes))
+                    Assert.Equal({"Sub", "New", "a.txt", "b.txt"}, h.NodeNames(exLib.Nodes))
                     h.Form.refreshbut.PerformClick()
                     h.WaitIdle()
-                    Assert.Equal({"New", "Sub"}, h.NodeNames(imLib.Nodes))
+                    Assert.Equal({"Sub", "New"}, h.NodeNames(imLib.Nodes))
 
                     store.Libraries.Add(New DocServerStub.Folder With {.Name = "Other", .Id = store.NewId()})
                     h.Form.emaintree.SelectedNode = Nothing

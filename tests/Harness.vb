@@ -114,7 +114,7 @@ Public Class Harness
     Public Sub WaitFor(ByVal cond As Func(Of Boolean), Optional ByVal what As String = "condition", Optional ByVal seconds As Integer = 60)
         Dim until = Date.Now.AddSeconds(seconds)
         While Not cond()
-            If Date.Now > until Then Throw New TimeoutException("Timed out waiting for " & what & ". Messages: " & String.Join(" | ", Messages) & " emainp=" & Form.emainp.Visible & " preload=" & Form.preload.Visible & " nodes=" & Form.emaintree.Nodes.Count & " exportpan=" & Form.exportpan.Visible & " parent=" & Form.emainp.Parent.Name)
+            If Date.Now > until Then Throw New TimeoutException("Timed out waiting for " & what & ". Messages: " & String.Join(" | ", Messages))
             Application.DoEvents()
             Threading.Thread.Sleep(5)
         End While
