@@ -60,6 +60,10 @@ Public Class Harness
                     watcher = New Timer With {.Interval = 50}
                     AddHandler watcher.Tick, AddressOf AnswerMessageBoxes
                     watcher.Start()
+                    ' Mono posts to one static control made on the first UI thread; aim it at this thread.
+                    Dim invoker As New Control()
+                    invoker.CreateControl()
+                    GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, invoker)
                     Form = New Form1()
                     Form.Show()
                     Pump()
@@ -110,11 +114,27 @@ Public Class Harness
     Public Sub WaitFor(ByVal cond As Func(Of Boolean), Optional ByVal what As String = "condition", Optional ByVal seconds As Integer = 60)
         Dim until = Date.Now.AddSeconds(seconds)
         While Not cond()
-            If Date.Now > until Then Throw New TimeoutException("Timed out waiting for " & what & ". Messages: " & String.Join(" | ", Messages) & " emainp=" & Form.emainp.Visible & " preload=" & Form.preload.Visible & " nodes=" & Form.emaintree.Nodes.Count & " exportpan=" & Form.exportpan.Visible & " parent=" & Form.emainp.Parent.Name)
+            If Date.Now > until Then Throw New TimeoutException("Timed out waiting for " & what & ". Messages: " & String.Join(" | ", Messages))
             Application.DoEvents()
             Threading.Thread.Sleep(5)
         End While
         Pump()
+    End Sub
+
+    ' Waits until none of the program's background workers is busy and their completions ran.
+    Public Sub WaitIdle(Optional ByVal what As String = "the program's workers")
+        Dim workers = GetType(Form1).GetFields(BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).
+            Where(Function(f) f.FieldType Is GetType(ComponentModel.BackgroundWorker)).
+            Select(Function(f) CType(f.GetValue(Form), ComponentModel.BackgroundWorker)).ToList()
+        For i = 1 To 3
+            WaitFor(Function() workers.All(Function(w) w Is Nothing OrElse Not w.IsBusy), what)
+        Next
+    End Sub
+
+    ' Selects a node as a click would, and lets what it starts finish.
+    Public Sub SelectNode(ByVal tree As TreeView, ByVal node As TreeNode)
+        tree.SelectedNode = node
+        WaitIdle("loading " & node.Text)
     End Sub
 
     ' Export login by the button, as a person would.
