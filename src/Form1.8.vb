@@ -259,7 +259,7 @@ Partial Public Class Form1
     End Sub
 #End Region
 
-    Private Sub renamefolders_Click(sender As Object, e As EventArgs)
+    Private Sub renamefolders_Click(sender As Object, e As EventArgs) Handles renamefolders.Click
         Dim ir_Srv As New pririvik.Srv
         ir_Srv.Url = ircurrenturl
         Dim Result As System.Xml.XmlElement
