@@ -490,7 +490,7 @@ Partial Public Class Form1
         ' files.
         eodelfiles.Checked = eodelfolders.Checked
     End Sub
-    Private Sub tfcheck_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub tfcheck_CheckedChanged(sender As Object, e As EventArgs) Handles tfcheck.CheckedChanged
         tfoptionspanel.Visible = tfcheck.Checked
         exselectionpan.Visible = Not tfcheck.Checked
         ' A text-file list exports files, so file export is forced on and locked until text-file
@@ -503,11 +503,11 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub tfexportbut_Click(sender As Object, e As EventArgs)
+    Private Sub tfexportbut_Click(sender As Object, e As EventArgs) Handles tfexportbut.Click
         tfcheck.Checked = True
     End Sub
 
-    Private Sub tfbrowsef_Click(sender As Object, e As EventArgs)
+    Private Sub tfbrowsef_Click(sender As Object, e As EventArgs) Handles tfbrowsef.Click
         ' Typing "fnames" into the path box and pressing browse clears it and shows the rename
         ' folders button instead of opening the file dialog.
         If tffilepath.Text = "fnames" Then
