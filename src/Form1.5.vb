@@ -473,7 +473,7 @@ Partial Public Class Form1
     Private Function isunderfolder(basefolder As String, localpath As String) As Boolean
         Dim basefull As String = Path.GetFullPath(basefolder).TrimEnd("\"c) & "\"
         Dim targetfull As String = Path.GetFullPath(localpath).TrimEnd("\"c) & "\"
-        Return targetfull.StartsWith(basefull, StringComparison.OrdinalIgnoreCase)
+        Return targetfull.Replace("/", "\").StartsWith(basefull.Replace("/", "\"), StringComparison.OrdinalIgnoreCase)
     End Function
     ''' <summary>
     ''' Turns "/" into "\" and collapses runs of spaces. The eight passes reduce runs of up to 256
