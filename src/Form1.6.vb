@@ -339,7 +339,7 @@ Partial Public Class Form1
                         shpatyy = dllfldr & shpatyy
                         Dim createpath As XmlElement = dllflds.CreateFolder(irauth, shpatyy)
 
-                        Dim shpatyysdg As String = fl.GetAttribute("Path")
+                        Dim shpatyysdg As String = odpt + nmeeeav
                         Dim mvflddel As XmlElement = dllflds.Move(irauth, shpatyysdg, shpatyy)
                         ' On a failed move, the path is retried with every ".eml" replaced by
                         ' ".email". The original path is logged whether or not either move
