@@ -2,14 +2,12 @@
 ' delete after export, and the refusals before an export starts.
 Public Class ExportTests
 
-    ' Selects the tree node at the given path of names and waits until its contents are loaded.
+    ' Selects the tree node at the given path of names, as clicks would, letting each load.
     Private Shared Sub SelectNode(ByVal h As Harness, ByVal ParamArray names As String())
         Dim nodes = h.Form.emaintree.Nodes
-        Dim node As TreeNode = Nothing
         For Each name In names
-            node = nodes.Cast(Of TreeNode)().First(Function(n) n.Text = name)
-            h.Form.emaintree.SelectedNode = node
-            h.WaitFor(Function() Not h.Form.foldanddocs.IsBusy AndAlso Not h.Form.loadcpp.IsBusy AndAlso Not h.Form.preload.Visible, "folder " & name)
+            Dim node = nodes.Cast(Of TreeNode)().First(Function(n) n.Text = name)
+            h.SelectNode(h.Form.emaintree, node)
             nodes = node.Nodes
         Next
         ' Custom property sets for the search panel are no part of these tests.

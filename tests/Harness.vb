@@ -52,27 +52,9 @@ Public Class Harness
     End Function
 
     ' Runs body on a new STA thread with a shown Form1; rethrows what it throws.
-    ' Mono's Windows Forms hands every BackgroundWorker's progress and completion to the thread
-    ' that first made a window, so every test's body runs on that one STA thread, in turn.
-    Private Shared ReadOnly uiWork As New Concurrent.BlockingCollection(Of Action)()
-    Private Shared ReadOnly uiThread As Threading.Thread = StartUiThread()
-
-    Private Shared Function StartUiThread() As Threading.Thread
-        Dim t As New Threading.Thread(
-            Sub()
-                For Each work In uiWork.GetConsumingEnumerable()
-                    work()
-                Next
-            End Sub) With {.IsBackground = True}
-        t.SetApartmentState(Threading.ApartmentState.STA)
-        t.Start()
-        Return t
-    End Function
-
     Public Sub Run(ByVal body As Action)
         Dim failure As ExceptionDispatchInfo = Nothing
-        Dim done As New Threading.ManualResetEvent(False)
-        uiWork.Add(
+        Dim t As New Threading.Thread(
             Sub()
                 Try
                     watcher = New Timer With {.Interval = 50}
@@ -91,10 +73,11 @@ Public Class Harness
                 Finally
                     watcher.Stop()
                     If Form IsNot Nothing Then Form.Dispose()
-                    done.Set()
                 End Try
             End Sub)
-        done.WaitOne()
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        t.Join()
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
