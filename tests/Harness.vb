@@ -35,6 +35,44 @@ Public Class Harness
         Directory.CreateDirectory(Path.Combine(Root, "store", relative))
     End Sub
 
+    ' Alpha with four documents named "report", dated, and property sets with rows on two of them:
+    ' Project (folders: Client, Start, Budget), Legal (Beta's folders), Invoice (documents of Gamma
+    ' and Alpha: Customer, Due) on q1 (Acme Ltd) and q2 (Globex). Starts the server.
+    Public Sub StoreReports(Optional ByVal pageSize As Integer = 50)
+        StoreFileOn("Alpha/Reports/q1 report.pdf", #1/10/2024#)
+        StoreFileOn("Alpha/Reports/q2 report.pdf", #4/10/2024#)
+        StoreFileOn("Alpha/Reports/Archive/q3 report.doc", #7/10/2024#)
+        StoreFileOn("Alpha/Reports/Archive/notes.txt", #7/10/2024#)
+        StoreFileOn("Alpha/Letters/report letter.doc", #12/1/2023#)
+        StoreFileOn("Beta/other report.pdf", #4/10/2024#)
+        StartServer(pageSize)
+        Dim t As String = Nothing
+        Dim srv = Client(t)
+        srv.CreatePropertySetDefinition(t, "Project", "Projects", False, True, False, "")
+        srv.AddPropertySetField(t, "Project", "Client", "Client", "TEXT", 40, True, 200, 1, "TEXTBOX")
+        srv.AddPropertySetField(t, "Project", "Start", "Start", "DATE", 10, False, 200, 2, "TEXTBOX")
+        srv.AddPropertySetField(t, "Project", "Budget", "Budget", "NUMBER", 10, False, 200, 3, "TEXTBOX")
+        srv.CreatePropertySetDefinition(t, "Legal", "Legal", False, True, False, "Beta")
+        srv.CreatePropertySetDefinition(t, "Invoice", "Invoices", True, False, False, "Gamma,Alpha")
+        srv.AddPropertySetField(t, "Invoice", "Customer", "Customer", "TEXT", 40, False, 200, 1, "TEXTBOX")
+        srv.AddPropertySetField(t, "Invoice", "Due", "Due", "DATE", 10, False, 200, 2, "TEXTBOX")
+        AddPropertyRow("\Alpha\Reports\q1 report.pdf", "Invoice", "Customer=Acme Ltd", "Due=2024-02-01")
+        AddPropertyRow("\Alpha\Reports\q2 report.pdf", "Invoice", "Customer=Globex", "Due=2024-05-01")
+    End Sub
+
+    Private Sub StoreFileOn(ByVal relative As String, ByVal created As Date)
+        StoreFile(relative)
+        File.SetLastWriteTime(Path.Combine(Root, "store", relative), created.AddHours(12))
+    End Sub
+
+    ' Adds a row ("field=value" each) of a property set to the folder or document at path.
+    Public Sub AddPropertyRow(ByVal path As String, ByVal setName As String, ByVal ParamArray values As String())
+        Dim t As String = Nothing
+        Dim attrs = String.Concat(values.Select(Function(v) " " & v.Split("="c)(0) & "=""" & System.Security.SecurityElement.Escape(v.Substring(v.IndexOf("="c) + 1)) & """"))
+        Dim res = CType(Client(t).AddPropertySetRow(t, path, "<Propertysets><propertyset Name=""" & setName & """><propertyrow" & attrs & " /></propertyset></Propertysets>"), XmlElement)
+        Assert.Equal("true", res.GetAttribute("success"))
+    End Sub
+
     Public Sub StartServer(Optional ByVal pageSize As Integer = 50)
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
@@ -151,6 +189,12 @@ Public Class Harness
         Form.ipass.Text = Password
         Form.ilogin.PerformClick()
         WaitFor(Function() Form.imainp.Visible AndAlso Not Form.preload.Visible, "import login")
+    End Sub
+
+    ' Clicks Search on the search panel and lets it finish.
+    Public Sub Search()
+        Form.dosearch.PerformClick()
+        WaitIdle()
     End Sub
 
     Public Function NodeNames(ByVal nodes As TreeNodeCollection) As String()

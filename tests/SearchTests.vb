@@ -3,45 +3,9 @@ Imports System.Reflection
 ' The search panel: custom property fields of a library, the search and its results list.
 Public Class SearchTests
 
-    ' Alpha with four documents named "report", dated, and property sets with rows on two of them.
-    Private Shared Sub Prepare(ByVal h As Harness, Optional ByVal pageSize As Integer = 50)
-        StoreFileOn(h, "Alpha/Reports/q1 report.pdf", #1/10/2024#)
-        StoreFileOn(h, "Alpha/Reports/q2 report.pdf", #4/10/2024#)
-        StoreFileOn(h, "Alpha/Reports/Archive/q3 report.doc", #7/10/2024#)
-        StoreFileOn(h, "Alpha/Reports/Archive/notes.txt", #7/10/2024#)
-        StoreFileOn(h, "Alpha/Letters/report letter.doc", #12/1/2023#)
-        StoreFileOn(h, "Beta/other report.pdf", #4/10/2024#)
-        h.StartServer(pageSize)
-        Dim t As String = Nothing
-        Dim srv = h.Client(t)
-        srv.CreatePropertySetDefinition(t, "Project", "Projects", False, True, False, "")
-        srv.AddPropertySetField(t, "Project", "Client", "Client", "TEXT", 40, True, 200, 1, "TEXTBOX")
-        srv.AddPropertySetField(t, "Project", "Start", "Start", "DATE", 10, False, 200, 2, "TEXTBOX")
-        srv.AddPropertySetField(t, "Project", "Budget", "Budget", "NUMBER", 10, False, 200, 3, "TEXTBOX")
-        srv.CreatePropertySetDefinition(t, "Legal", "Legal", False, True, False, "Beta")
-        srv.CreatePropertySetDefinition(t, "Invoice", "Invoices", True, False, False, "Gamma,Alpha")
-        srv.AddPropertySetField(t, "Invoice", "Customer", "Customer", "TEXT", 40, False, 200, 1, "TEXTBOX")
-        srv.AddPropertySetField(t, "Invoice", "Due", "Due", "DATE", 10, False, 200, 2, "TEXTBOX")
-        For Each row In {"q1 report.pdf|Acme Ltd|2024-02-01", "q2 report.pdf|Globex|2024-05-01"}
-            Dim v = row.Split("|"c)
-            Dim res = CType(srv.AddPropertySetRow(t, "\Alpha\Reports\" & v(0), "<Propertysets><propertyset Name=""Invoice""><propertyrow Customer=""" & v(1) & """ Due=""" & v(2) & """ /></propertyset></Propertysets>"), XmlElement)
-            Assert.Equal("true", res.GetAttribute("success"))
-        Next
-    End Sub
-
-    Private Shared Sub StoreFileOn(ByVal h As Harness, ByVal relative As String, ByVal created As Date)
-        h.StoreFile(relative)
-        File.SetLastWriteTime(Path.Combine(h.Root, "store", relative), created.AddHours(12))
-    End Sub
-
     Private Shared Sub SelectLibrary(ByVal h As Harness, ByVal name As String)
         h.ExportLogin()
         h.SelectNode(h.Form.emaintree, h.Form.emaintree.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = name))
-    End Sub
-
-    Private Shared Sub Search(ByVal h As Harness)
-        h.Form.dosearch.PerformClick()
-        h.WaitIdle()
     End Sub
 
     Private Shared Function Column(ByVal h As Harness, ByVal index As Integer) As String()
@@ -59,7 +23,7 @@ Public Class SearchTests
     <Fact>
     Public Sub LibraryPropertyFieldsFollowTheirTypes()
         Using h As New Harness()
-            Prepare(h)
+            h.StoreReports()
             h.Run(
                 Sub()
                     SelectLibrary(h, "Alpha")
@@ -117,14 +81,14 @@ Public Class SearchTests
     <Fact>
     Public Sub SearchByNameDateAndPropertyPagesThroughResults()
         Using h As New Harness()
-            Prepare(h, 3)
+            h.StoreReports(3)
             h.Run(
                 Sub()
                     SelectLibrary(h, "Alpha")
                     h.Form.sfordocs.SelectedIndex = 1
                     h.WaitIdle()
                     h.Form.sfdname.Text = "REPORT"
-                    Search(h)
+                    h.Search()
                     Assert.Equal({"q1 report.pdf", "q2 report.pdf", "q3 report.doc"}, Column(h, 0))
                     Assert.Equal("3+ Files", h.Form.reslabel.Text)
                     Assert.True(h.Form.resloadnext.Available)
@@ -139,29 +103,29 @@ Public Class SearchTests
                     h.Form.sdatecrit.SelectedIndex = 0
                     h.Form.sdatefrom.Value = #3/1/2024#
                     h.Form.sdateto.Value = #6/30/2024#
-                    Search(h)
+                    h.Search()
                     Assert.Equal({"q2 report.pdf"}, Column(h, 0))
                     h.Form.sdatecrit.SelectedIndex = 1
                     h.Form.sdatefrom.Value = #4/10/2024#
-                    Search(h)
+                    h.Search()
                     Assert.Equal({"q2 report.pdf", "q3 report.doc"}, Column(h, 0))
                     h.Form.sdatecrit.SelectedIndex = 2
-                    Search(h)
+                    h.Search()
                     Assert.Equal({"q1 report.pdf", "q2 report.pdf", "report letter.doc"}, Column(h, 0))
                     h.Form.sdatecrit.SelectedIndex = 3
                     h.Form.sdatefrom.Value = #7/10/2024#
-                    Search(h)
+                    h.Search()
                     Assert.Equal({"q3 report.doc"}, Column(h, 0))
 
                     ' One property field: text contains, a date field on or after.
                     h.Form.sdatecrit.SelectedIndex = 4
                     h.Form.sfdname.Text = ""
                     Box(h, "Customer").Text = "acme"
-                    Search(h)
+                    h.Search()
                     Assert.Equal({"q1 report.pdf"}, Column(h, 0))
                     Box(h, "Customer").Text = ""
                     Box(h, "Due").Text = "01/03/2024"
-                    Search(h)
+                    h.Search()
                     Assert.Equal({"q2 report.pdf"}, Column(h, 0))
                     Assert.Equal("1 Files", h.Form.reslabel.Text)
                     Assert.Empty(h.Messages)
@@ -170,12 +134,12 @@ Public Class SearchTests
                     h.Form.sfordocs.SelectedIndex = 0
                     h.WaitIdle()
                     h.Form.sfdname.Text = "arch"
-                    Search(h)
+                    h.Search()
                     Assert.Equal({"Archive"}, Column(h, 0))
                     Assert.Equal({"\Alpha\Reports\"}, Column(h, 1))
                     Assert.Equal("1 Folders", h.Form.reslabel.Text)
                     h.Form.sfdname.Text = "zzz"
-                    Search(h)
+                    h.Search()
                     Assert.Equal({"No Results Found"}, h.Messages)
                     Assert.False(h.Form.respanel.Visible)
                 End Sub)
@@ -185,14 +149,14 @@ Public Class SearchTests
     <Fact>
     Public Sub ColumnHeaderSortsAndSecondClickReverses()
         Using h As New Harness()
-            Prepare(h)
+            h.StoreReports()
             h.Run(
                 Sub()
                     SelectLibrary(h, "Alpha")
                     h.Form.sfordocs.SelectedIndex = 1
                     h.WaitIdle()
                     h.Form.sfdname.Text = "report"
-                    Search(h)
+                    h.Search()
                     Dim click = Sub(c As Integer) GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(h.Form.reslist, {New ColumnClickEventArgs(c)})
                     click(1)
                     Assert.Equal({"\Alpha\Letters", "\Alpha\Reports", "\Alpha\Reports", "\Alpha\Reports\Archive"}, Column(h, 1))
@@ -209,14 +173,14 @@ Public Class SearchTests
     <Fact>
     Public Sub SelectingSomeResultsOffersExportSelected()
         Using h As New Harness()
-            Prepare(h)
+            h.StoreReports()
             h.Run(
                 Sub()
                     SelectLibrary(h, "Alpha")
                     h.Form.sfordocs.SelectedIndex = 1
                     h.WaitIdle()
                     h.Form.sfdname.Text = "report"
-                    Search(h)
+                    h.Search()
                     Assert.True(h.Form.eallres.Visible AndAlso h.Form.eallres.Checked)
                     Assert.False(h.Form.eselectres.Visible)
                     h.Form.reslist.Items(1).Selected = True
