@@ -15,7 +15,8 @@ End Class
 Partial Public Class Operations
 
     ' xmlcriteria: <search> with <ITEM NAME="…" VALUE="…"/> criteria; the results are kept for the
-    ' ticket, sorted by name, and read through GetNextSearchPage.
+    ' ticket, sorted by name, and read through GetNextSearchPage. A library is no folder result (the
+    ' export handles a selected library itself and would otherwise take it for a folder).
     Public Function Search() As XmlElement
         Dim kept As New SearchResult()
         store.SearchResults(r.Str("AuthenticationTicket")) = kept
@@ -37,9 +38,9 @@ Partial Public Class Operations
         End If
         Dim found As IEnumerable(Of Object)
         Select Case value("SEARCHFOR")
-            Case "FOLDERSONLY" : found = folders.Cast(Of Object)()
+            Case "FOLDERSONLY" : found = folders.Where(Function(f) f.Parent IsNot Nothing).Cast(Of Object)()
             Case "DOCUMENTSONLY" : found = folders.SelectMany(Function(f) f.Documents).Cast(Of Object)()
-            Case Else : found = folders.Cast(Of Object)().Concat(folders.SelectMany(Function(f) f.Documents))
+            Case Else : found = folders.Where(Function(f) f.Parent IsNot Nothing).Cast(Of Object)().Concat(folders.SelectMany(Function(f) f.Documents))
         End Select
 
         For Each item In items
