@@ -550,7 +550,7 @@ Partial Public Class Form1
                     ' 09:07:02 gives "202435_090702"; the name changes only once per second.
                     foldernamedeleete = DateTime.Today.Year.ToString & DateTime.Today.Month.ToString & DateTime.Today.Day.ToString & "_" & shh & shm & shs
                     exsaveloc = exsaveloc & "\pririVik_Export_" & foldernamedeleete
-                    My.Computer.FileSystem.CreateDirectory(exsaveloc)
+                    My.Computer.FileSystem.CreateDirectory(exsaveloc & "\Files")
                     ' The export starts only once this folder exists.
                     If Not My.Computer.FileSystem.DirectoryExists(exsaveloc) Then
                         MsgBox("Unable to create local folder: " & exsaveloc)
@@ -602,7 +602,7 @@ Partial Public Class Form1
                             exfoldersdel = eodelfolders.Checked
                             createlocalpath = True
                         Else
-                            exfolders1 = False
+                            exfolders1 = False : exfolderscp = False : exfoldersdel = False
                             createlocalpath = False
                         End If
                         If eofiles.Checked Then

@@ -40,7 +40,7 @@ Partial Public Class Form1
                     Do While exlastpage = "TRUE" = False
                         exportnextPages()
                     Loop
-                    exportfilesfromfolderlist()
+                    If trowDS1 Is exwhat.Nodes(exwhat.Nodes.Count - 1) Then exportfilesfromfolderlist()
                 Else
                     'Get Documents
                     singlefilesdownload(trowDS1.Tag)
@@ -226,7 +226,7 @@ Partial Public Class Form1
                     newfldXmlE.InnerXml = foldermeta1.GetElementsByTagName("Propertysets").Item(0).OuterXml
                     xxexportfiless.DocumentElement.AppendChild(newfldXmlE)
                     'Load Custom Properties()
-                    For Each pset As XmlElement In document.GetElementsByTagName("propertyset")
+                    For Each pset As XmlElement In foldermeta1.GetElementsByTagName("propertyset")
                         Dim psetname As String = pset.GetAttribute("Name")
                         If psetlist.Items.Contains(psetname) = False Then
                             psetlist.Items.Add(psetname)

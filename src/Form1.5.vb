@@ -109,7 +109,7 @@ Partial Public Class Form1
                         Next
                     End If
 
-                    If checkfolder Then
+                    If checkfolder And Not foldlistasall.Items.Contains(getpath) And Not folderlistexport.Contains(getpath) Then
                         Dim xy = xxexportfiless.CreateElement("folder")
                         xy.SetAttribute("Name", getname)
                         xy.SetAttribute("DomainName", xdom)
