@@ -121,24 +121,30 @@ Partial Public Class Operations
         Return r.Ok()
     End Function
 
-    ' A folder (with all it holds) or a document into the folder at DestinationPath.
+    ' A folder (with all it holds) or a document into the folder at DestinationPath, or to its new path.
     Public Function Move() As XmlElement
         Dim dest = store.FindFolder(r.Str("DestinationPath"))
+        Dim newName As String = Nothing
+        ' A destination that is no folder is the item's new path: an existing folder and a name.
+        Dim dp = Store.Parts(r.Str("DestinationPath"))
+        If dest Is Nothing AndAlso dp.Length > 1 Then dest = store.FindFolder(String.Join("\", dp.Take(dp.Length - 1))) : newName = dp.Last()
         If dest Is Nothing Then Return r.Fail("Destination folder not found: " & r.Str("DestinationPath"))
         Dim f = store.FindFolder(r.Str("SourcePath"))
         If f IsNot Nothing Then
             If f.Parent Is Nothing Then Return r.Fail("A library cannot be moved: " & f.Name)
             If dest.IsWithin(f) Then Return r.Fail("A folder cannot be moved into itself: " & f.Path())
-            If dest.FindFolder(f.Name) IsNot Nothing Then Return r.Fail("A folder of that name already exists: " & f.Name)
+            If dest.FindFolder(If(newName, f.Name)) IsNot Nothing Then Return r.Fail("A folder of that name already exists: " & If(newName, f.Name))
             f.Parent.Folders.Remove(f)
+            f.Name = If(newName, f.Name)
             f.Parent = dest
             dest.Folders.Add(f)
             Return r.Ok()
         End If
         Dim d = store.FindDocument(r.Str("SourcePath"))
         If d Is Nothing Then Return r.Fail("Not found: " & r.Str("SourcePath"))
-        If dest.FindDocument(d.Name) IsNot Nothing Then Return r.Fail("A document of that name already exists: " & d.Name)
+        If dest.FindDocument(If(newName, d.Name)) IsNot Nothing Then Return r.Fail("A document of that name already exists: " & If(newName, d.Name))
         d.Folder.Documents.Remove(d)
+        d.Name = If(newName, d.Name)
         d.Folder = dest
         dest.Documents.Add(d)
         Return r.Ok()
