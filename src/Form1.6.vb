@@ -585,7 +585,7 @@ Partial Public Class Form1
         preload.SendToBack()
         iirnav.Focus()
     End Sub
-    Private Sub iioriginalpath_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iioriginalpath_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iioriginalpath.CheckedChanged
         If iioriginalpath.Checked Then
 
 
@@ -697,7 +697,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub iiproclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iiproclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iiproclose.Click
         iiimportprogress.Visible = False
     End Sub
 

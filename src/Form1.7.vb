@@ -37,9 +37,9 @@ Partial Public Class Form1
         ' here before the worker starts. The panels are disabled above so the options cannot
         ' change during the run.
         imxmlfile = iiinfoexportdata.Text
-        ' Earlier versions are looked up in a "versions" folder beside the data file, with one
+        ' Earlier versions are looked up in the "Versions" folder (as the export writes it) beside the data file, with one
         ' subfolder per document named by its FileID.
-        imversfolder = Path.GetDirectoryName(imxmlfile) & "\versions\"
+        imversfolder = Path.GetDirectoryName(imxmlfile) & "\Versions\"
         imfolders = iifolders.Checked
         imfolderscp = iifolderscp.Checked
         imfoldersdesc = iifoldersdesc.Checked
@@ -67,7 +67,7 @@ Partial Public Class Form1
         logfilemode = False
     End Sub
 
-    Private Sub iiimportwork_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub iiimportwork_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles iiimportwork.DoWork
 
 
         ' The "CP_Defenitions" folder of property set definitions is expected beside the data

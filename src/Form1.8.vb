@@ -175,7 +175,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Import"
-    Private Sub iiimportwork_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs)
+    Private Sub iiimportwork_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles iiimportwork.ProgressChanged
         ' Errors are told apart only by the "ERROR(" prefix; an exception message without it goes
         ' to the description list.
         If immessaged.Contains("ERROR(") Then
@@ -218,7 +218,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub iiimportwork_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub iiimportwork_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles iiimportwork.RunWorkerCompleted
         iiplogdes.Items.Add("********************* " & DateTime.Now.ToShortDateString & " " & DateTime.Now.ToShortTimeString & " ************************* ")
         iiplogdes.Items.Add(" ")
         iiplogdes.SelectedIndex = iiplogdes.Items.Count - 1
