@@ -1,0 +1,124 @@
+' Importing an export back through the import panel.
+Public Class ImportTests
+
+    Private Shared Function RandomBytes(ByVal size As Integer, ByVal seed As Integer) As Byte()
+        Dim b(size - 1) As Byte
+        Call New Random(seed).NextBytes(b)
+        Return b
+    End Function
+
+    ' Writes <data>/infoExportData.xml with the given elements and returns its path.
+    Private Shared Function DataFile(ByVal h As Harness, ByVal elements As String, Optional ByVal name As String = "infoExportData.xml") As String
+        Dim dir = Path.Combine(h.Root, "data")
+        Directory.CreateDirectory(dir)
+        Dim file1 = Path.Combine(dir, name)
+        File.WriteAllText(file1, "<DATA>" & elements & "</DATA>")
+        Return file1
+    End Function
+
+    ' Browse… picks the file, as a person would.
+    Private Shared Sub Load(ByVal h As Harness, ByVal file1 As String)
+        h.NextFile = file1
+        h.Form.iiloadfile.PerformClick()
+        h.Pump()
+    End Sub
+
+    Private Shared Sub ImportAndWait(ByVal h As Harness)
+        h.Form.iiimportdo.PerformClick()
+        h.WaitFor(Function() h.Form.iiproclose.Visible, "import")
+    End Sub
+
+    <Fact>
+    Public Sub BrowseRefusesAFileOfAnotherName()
+        Using h As New Harness()
+            h.StoreFolder("Lib")
+            h.StartServer()
+            h.Run(
+                Sub()
+                    h.ImportLogin()
+                    Load(h, DataFile(h, "<folder Name=""A"" DomainName=""Lib"" Path=""\A"" Description="""" />", "export.xml"))
+                    Assert.Equal({"Invalid infoExport Data File"}, h.Messages)
+                    Assert.False(h.Form.iiimportdo.Enabled)
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BrowseRefusesADataFileWithoutFoldersOrDocuments()
+        Using h As New Harness()
+            h.StoreFolder("Lib")
+            h.StartServer()
+            h.Run(
+                Sub()
+                    h.ImportLogin()
+                    Load(h, DataFile(h, ""))
+                    Assert.Equal({"Data file does not contain valid data"}, h.Messages)
+                    Assert.False(h.Form.iiimportdo.Enabled)
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportWithNeitherFoldersNorFilesTickedStartsNothing()
+        Using h As New Harness()
+            h.StoreFolder("Lib")
+            h.StartServer()
+            h.Run(
+                Sub()
+                    h.ImportLogin()
+                    Load(h, DataFile(h, "<folder Name=""A"" DomainName=""Lib"" Path=""\A"" Description="""" />"))
+                    Assert.True(h.Form.iiimportdo.Enabled)
+                    h.Form.iirnav.SelectedNode = h.Form.iirnav.Nodes(0)
+                    h.WaitFor(Function() Not h.Form.preload.Visible, "tree")
+                    h.Form.iifolders.Checked = False
+                    h.Form.iifiles.Checked = False
+                    h.Form.iiimportdo.PerformClick()
+                    h.Pump()
+                    Assert.Equal({"Please select folder(s) or file(s) to import"}, h.Messages)
+                    Assert.False(h.Form.iiimportprogress.Visible)
+                    Assert.Null(h.Server.Store.FindFolder("Lib\A"))
+                End Sub)
+        End Using
+    End Sub
+
+    ' A hand-made export put back at its original path: the file and its earlier version are
+    ' over 2 MB and go in chunks, the second as a new version of the first.
+    <Fact>
+    Public Sub ImportToTheOriginalPathSendsLargeFilesInChunks()
+        Using h As New Harness()
+            h.StoreFolder("Lib/Sub")
+            h.StartServer()
+            Dim current = RandomBytes(3 * 1024 * 1024 + 5, 1)
+            Dim earlier = RandomBytes(2 * 1024 * 1024 + 100, 2)
+            Dim data = DataFile(h, "<folder Name=""Sub"" DomainName=""Lib"" Path=""\Sub"" Description=""Folder note"" FolderID=""2"" />" &
+                                   "<document Name=""big.bin"" Path=""\Sub\big.bin"" DomainName=""Lib"" Description=""Big one"" FileID=""7"" LPath=""" & Path.Combine(h.Root, "data", "Files", "7.bin") & """ />")
+            Directory.CreateDirectory(Path.Combine(h.Root, "data", "Files"))
+            File.WriteAllBytes(Path.Combine(h.Root, "data", "Files", "7.bin"), current)
+            Directory.CreateDirectory(Path.Combine(h.Root, "data", "Versions", "7"))
+            File.WriteAllBytes(Path.Combine(h.Root, "data", "Versions", "7", "big_1.bin"), earlier)
+            h.Run(
+                Sub()
+                    h.ImportLogin()
+                    Load(h, data)
+                    Assert.True(h.Form.iifolders.Checked And Not h.Form.iifolders.Enabled)
+                    h.Form.iifilescp.Checked = False
+                    h.Form.iiversions.Checked = True
+                    ImportAndWait(h)
+                    Assert.Empty(h.Messages)
+                    Assert.True(h.Form.iiimportprogress.Visible)
+                    h.Form.iiproclose.PerformClick()
+                    Assert.False(h.Form.iiimportprogress.Visible)
+                    Assert.True(File.Exists(Path.Combine(h.Root, "data", "Import_log.txt")))
+                    Assert.Equal({"Lib"}, h.NodeNames(h.Form.iirnav.Nodes))
+                End Sub)
+            Assert.Equal("Folder note", h.Server.Store.FindFolder("Lib\Sub").Description)
+            Dim d = h.Server.Store.FindDocument("Lib\Sub\big.bin")
+            Assert.Equal("Big one", d.Description)
+            Assert.Equal(2, d.Versions.Count)
+            Assert.Equal(earlier, d.Versions(0))
+            Assert.Equal(current, d.Versions(1))
+            Assert.Null(d.LockedBy)
+        End Using
+    End Sub
+
+End Class
