@@ -26,6 +26,7 @@ Public Class ImportTests
     Private Shared Sub ImportAndWait(ByVal h As Harness)
         h.Form.iiimportdo.PerformClick()
         h.WaitFor(Function() h.Form.iiproclose.Visible, "import")
+        h.WaitIdle()
     End Sub
 
     <Fact>
@@ -68,8 +69,7 @@ Public Class ImportTests
                     h.ImportLogin()
                     Load(h, DataFile(h, "<folder Name=""A"" DomainName=""Lib"" Path=""\A"" Description="""" />"))
                     Assert.True(h.Form.iiimportdo.Enabled)
-                    h.Form.iirnav.SelectedNode = h.Form.iirnav.Nodes(0)
-                    h.WaitFor(Function() Not h.Form.preload.Visible, "tree")
+                    h.SelectNode(h.Form.iirnav, h.Form.iirnav.Nodes(0))
                     h.Form.iifolders.Checked = False
                     h.Form.iifiles.Checked = False
                     h.Form.iiimportdo.PerformClick()
