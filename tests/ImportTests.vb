@@ -82,7 +82,8 @@ Public Class ImportTests
     End Sub
 
     ' A hand-made export put back at its original path: the file and its earlier version are
-    ' over 2 MB and go in chunks, the second as a new version of the first.
+    ' over 2 MB and go in chunks, the second as a new version of the first; a file missing on
+    ' disk is logged as an error.
     <Fact>
     Public Sub ImportToTheOriginalPathSendsLargeFilesInChunks()
         Using h As New Harness()
@@ -91,7 +92,8 @@ Public Class ImportTests
             Dim current = RandomBytes(3 * 1024 * 1024 + 5, 1)
             Dim earlier = RandomBytes(2 * 1024 * 1024 + 100, 2)
             Dim data = DataFile(h, "<folder Name=""Sub"" DomainName=""Lib"" Path=""\Sub"" Description=""Folder note"" FolderID=""2"" />" &
-                                   "<document Name=""big.bin"" Path=""\Sub\big.bin"" DomainName=""Lib"" Description=""Big one"" FileID=""7"" LPath=""" & Path.Combine(h.Root, "data", "Files", "7.bin") & """ />")
+                                   "<document Name=""big.bin"" Path=""\Sub\big.bin"" DomainName=""Lib"" Description=""Big one"" FileID=""7"" LPath=""" & Path.Combine(h.Root, "data", "Files", "7.bin") & """ />" &
+                                   "<document Name=""gone.txt"" Path=""\Sub\gone.txt"" DomainName=""Lib"" Description="""" FileID=""8"" LPath=""" & Path.Combine(h.Root, "data", "Files", "8.txt") & """ />")
             Directory.CreateDirectory(Path.Combine(h.Root, "data", "Files"))
             File.WriteAllBytes(Path.Combine(h.Root, "data", "Files", "7.bin"), current)
             Directory.CreateDirectory(Path.Combine(h.Root, "data", "Versions", "7"))
@@ -109,6 +111,8 @@ Public Class ImportTests
                     h.Form.iiproclose.PerformClick()
                     Assert.False(h.Form.iiimportprogress.Visible)
                     Assert.True(File.Exists(Path.Combine(h.Root, "data", "Import_log.txt")))
+                    Assert.Contains("ERROR(UL): Local file not found: " & Path.Combine(h.Root, "data", "Files", "8.txt"), File.ReadAllText(Path.Combine(h.Root, "data", "Import_Error_log.txt")))
+                    Assert.Contains(h.Form.iiplogerror.Items.Cast(Of String)(), Function(x) x.StartsWith("ERROR(UL)"))
                     Assert.Equal({"Lib"}, h.NodeNames(h.Form.iirnav.Nodes))
                 End Sub)
             Assert.Equal("Folder note", h.Server.Store.FindFolder("Lib\Sub").Description)
