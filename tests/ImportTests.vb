@@ -68,7 +68,7 @@ Public Class ImportTests
                 Sub()
                     h.ImportLogin()
                     Load(h, DataFile(h, "<folder Name=""A"" DomainName=""Lib"" Path=""\A"" Description="""" />"))
-                    Assert.True(h.Form.iiimportdo.Enabled)
+                    Assert.True(h.Form.iiimportdo.Enabled And h.Form.iifoldoptions.Visible)
                     h.SelectNode(h.Form.iirnav, h.Form.iirnav.Nodes(0))
                     h.Form.iifolders.Checked = False
                     h.Form.iifiles.Checked = False
