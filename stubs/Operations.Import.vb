@@ -91,15 +91,15 @@ Partial Public Class Operations
         Return ok
     End Function
 
-    ' The received file becomes a new document at Path, or a new version of the one there.
+    ' The received file is stored as UploadDocument stores its content: a new document at Path,
+    ' or a new version of the one there.
     Public Function UploadDocumentWithHandler() As XmlElement
         Dim up = FindUpload()
         If up Is Nothing Then Return r.Fail("Invalid upload handler")
         If Not up.Complete Then Return r.Fail("The upload has not received its last chunk")
-        Dim err = store.PutDocument(r.Str("Path"), up.Data.ToArray(), CurrentUser())
-        If err <> "" Then Return r.Fail(err)
-        store.Uploads.Remove(r.Str("UploadHandler"))
-        Return r.Ok()
+        Dim res = StoreUpload(r.Str("Path"), up.Data.ToArray())
+        If res.GetAttribute("success") = "true" Then store.Uploads.Remove(r.Str("UploadHandler"))
+        Return res
     End Function
 
     Private Function FindUpload() As Upload
@@ -113,23 +113,6 @@ End Class
 Partial Public Class Store
 
     Public ReadOnly Uploads As New Dictionary(Of String, Upload)
-
-    ' Stores bytes as the document at path ("Lib\Sub\name"): a new document in an existing
-    ' folder, or the newest (published) version of the document already there. "" or the reason.
-    Public Function PutDocument(ByVal path As String, ByVal bytes As Byte(), ByVal user As User) As String
-        Dim p = Parts(path)
-        If p.Length < 2 Then Return "Invalid document path: " & path
-        Dim f = FindFolder(String.Join("\", p.Take(p.Length - 1)))
-        If f Is Nothing Then Return "Folder not found: " & path
-        Dim d = f.FindDocument(p(p.Length - 1))
-        If d Is Nothing Then
-            d = f.AddDocument(p(p.Length - 1), NewId())
-        ElseIf d.IsLockedByOther(user) Then
-            Return "Document is locked by " & d.LockedBy
-        End If
-        d.Versions.Add(bytes)
-        Return ""
-    End Function
 
 End Class
 
