@@ -81,13 +81,13 @@ Public Class ImportTests
         End Using
     End Sub
 
-    ' A hand-made export put back at its original path: the file and its earlier version are
-    ' over 2 MB and go in chunks, the second as a new version of the first; a file missing on
-    ' disk is logged as an error.
+    ' A hand-made export put back at its original path, whose library is missing: the file and
+    ' its earlier version are over 2 MB and go in chunks, the second as a new version of the
+    ' first; a file missing on disk is logged as an error.
     <Fact>
-    Public Sub ImportToTheOriginalPathSendsLargeFilesInChunks()
+    Public Sub ImportToTheOriginalPathCreatesItAndSendsLargeFilesInChunks()
         Using h As New Harness()
-            h.StoreFolder("Lib/Sub")
+            h.StoreFolder("Other")
             h.StartServer()
             Dim current = RandomBytes(3 * 1024 * 1024 + 5, 1)
             Dim earlier = RandomBytes(2 * 1024 * 1024 + 100, 2)
@@ -113,7 +113,7 @@ Public Class ImportTests
                     Assert.True(File.Exists(Path.Combine(h.Root, "data", "Import_log.txt")))
                     Assert.Contains("ERROR(UL): Local file not found: " & Path.Combine(h.Root, "data", "Files", "8.txt"), File.ReadAllText(Path.Combine(h.Root, "data", "Import_Error_log.txt")))
                     Assert.Contains(h.Form.iiplogerror.Items.Cast(Of String)(), Function(x) x.StartsWith("ERROR(UL)"))
-                    Assert.Equal({"Lib"}, h.NodeNames(h.Form.iirnav.Nodes))
+                    Assert.Equal({"Other", "Lib"}, h.NodeNames(h.Form.iirnav.Nodes))
                 End Sub)
             Assert.Equal("Folder note", h.Server.Store.FindFolder("Lib\Sub").Description)
             Dim d = h.Server.Store.FindDocument("Lib\Sub\big.bin")
@@ -122,6 +122,72 @@ Public Class ImportTests
             Assert.Equal(earlier, d.Versions(0))
             Assert.Equal(current, d.Versions(1))
             Assert.Null(d.LockedBy)
+        End Using
+    End Sub
+
+    ' Exports two files of Lib\Sub (one over 2 MB, one with an earlier version, a description, a
+    ' property row and a comment) with the folder's description and row, then imports that
+    ' export under the library Dest, on a server that has meanwhile lost the property set.
+    <Fact>
+    Public Sub RoundTripImportsAnExportUnderTheSelectedFolder()
+        Using h As New Harness()
+            h.StoreFile("Lib/Sub/a.txt", "first")
+            h.StoreFolder("Dest")
+            Dim big = RandomBytes(3 * 1024 * 1024, 3)
+            File.WriteAllBytes(Path.Combine(h.Root, "store", "Lib", "Sub", "big.bin"), big)
+            h.StartServer()
+            Dim t As String = Nothing
+            Dim srv = h.Client(t)
+            srv.UploadDocument(t, "\Lib\Sub\a.txt", Text.Encoding.UTF8.GetBytes("second"))
+            srv.UpdateDocumentProperties(t, "\Lib\Sub\a.txt", "", "About a", "")
+            srv.UpdateFolderProperties(t, "\Lib\Sub", "", "About Sub")
+            srv.AddDocumentComment(t, "\Lib\Sub\a.txt", "looks fine")
+            srv.CreatePropertySetDefinition(t, "Info", "Information", True, True, False, "")
+            srv.AddPropertySetField(t, "Info", "Owner", "Owner", "TEXT", 40, False, 200, 1, "TEXTBOX")
+            srv.AddPropertySetRow(t, "\Lib\Sub\a.txt", "<Propertysets><propertyset Name=""Info""><propertyrow Owner=""Ann &amp; Bo"" /></propertyset></Propertysets>")
+            srv.AddPropertySetRow(t, "\Lib\Sub", "<Propertysets><propertyset Name=""Info""><propertyrow Owner=""Team"" /></propertyset></Propertysets>")
+            Dim store = h.Server.Store
+            Dim list = Path.Combine(h.Root, "ids.txt")
+            File.WriteAllLines(list, {store.FindDocument("Lib\Sub\a.txt").Id.ToString(), store.FindDocument("Lib\Sub\big.bin").Id.ToString()})
+            Dim saveTo = Path.Combine(h.Root, "out")
+            Directory.CreateDirectory(saveTo)
+            h.Run(
+                Sub()
+                    h.ExportLogin()
+                    h.SelectNode(h.Form.emaintree, h.Form.emaintree.Nodes(0))
+                    h.Form.tfexportbut.PerformClick()
+                    h.NextFile = list
+                    h.Form.tfbrowsef.PerformClick()
+                    h.Form.eofolderscp.Checked = True
+                    h.Form.eoversions.Checked = True
+                    h.Form.esaveloc.Text = saveTo
+                    h.Form.eodoexport.PerformClick()
+                    h.WaitFor(Function() h.Form.pcloseb.Visible, "export")
+                    h.Form.pcloseb.PerformClick()
+                    Dim dir = Directory.GetDirectories(saveTo).Single()
+                    h.Messages.Clear()
+                    store.PropertySets.Clear()
+
+                    h.ImportLogin()
+                    Load(h, Path.Combine(dir, "infoExportData.xml"))
+                    h.SelectNode(h.Form.iirnav, h.Form.iirnav.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = "Dest"))
+                    h.Form.iifolderscp.Checked = True
+                    h.Form.iiversions.Checked = True
+                    ImportAndWait(h)
+                    Assert.Empty(h.Messages)
+                    Assert.False(File.Exists(Path.Combine(dir, "Import_Error_log.txt")))
+                    Assert.Equal({"Sub"}, h.NodeNames(h.Form.iirnav.SelectedNode.Nodes))
+                End Sub)
+            Dim folder = store.FindFolder("Dest\Sub")
+            Assert.Equal("About Sub", folder.Description)
+            Assert.Equal("Team", folder.Properties.Single().Value("Owner"))
+            Dim a = store.FindDocument("Dest\Sub\a.txt")
+            Assert.Equal({"first", "second"}, a.Versions.Select(Function(v) Text.Encoding.UTF8.GetString(v)))
+            Assert.Equal("About a", a.Description)
+            Assert.Equal("Ann & Bo", a.Properties.Single().Value("Owner"))
+            Assert.Equal("looks fine", a.Comments.Single().Text)
+            Assert.Equal(big, store.FindDocument("Dest\Sub\big.bin").Versions.Single())
+            Assert.Equal({"Owner"}, store.FindPropertySet("Info").Fields.Select(Function(f) f.FieldName))
         End Using
     End Sub
 
