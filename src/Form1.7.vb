@@ -37,7 +37,7 @@ Partial Public Class Form1
         ' here before the worker starts. The panels are disabled above so the options cannot
         ' change during the run.
         imxmlfile = iiinfoexportdata.Text
-        ' Earlier versions are looked up in the "Versions" folder (as the export writes it) beside the data file, with one
+        ' Earlier versions are looked up in the "Versions" folder beside the data file, with one
         ' subfolder per document named by its FileID.
         imversfolder = Path.GetDirectoryName(imxmlfile) & "\Versions\"
         imfolders = iifolders.Checked
