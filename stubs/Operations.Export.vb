@@ -26,7 +26,7 @@ Partial Public Class Operations
         If f Is Nothing Then Return r.Fail("Folder not found: " & r.Str("Path"))
         Dim res = r.Ok()
         res.SetAttribute("itemcount", f.Documents.Count.ToString())
-        For Each d In f.Documents.Skip((Math.Max(1, r.Int("PageNumber")) - 1) * store.PageSize).Take(store.PageSize)
+        For Each d In PageOf(f.Documents)
             r.Add(res, "d", "n", d.Name, "id", d.Id.ToString())
         Next
         Return res

@@ -52,10 +52,15 @@ Partial Public Class Operations
         Dim all = items.ToList()
         Dim res = r.Ok()
         res.SetAttribute("itemcount", all.Count.ToString())
-        For Each item In all.Skip((Math.Max(1, r.Int("PageNumber")) - 1) * store.PageSize).Take(store.PageSize)
+        For Each item In PageOf(all)
             r.Add(res, item.Key, "n", item.Value)
         Next
         Return res
+    End Function
+
+    ' The items of page PageNumber (counting from 1) at the store's page size.
+    Private Function PageOf(Of T)(ByVal items As IEnumerable(Of T)) As IEnumerable(Of T)
+        Return items.Skip((Math.Max(1, r.Int("PageNumber")) - 1) * store.PageSize).Take(store.PageSize)
     End Function
 
     ' <folder Name Path FolderID Description>; Path is the folder's full path, ending in its name.
