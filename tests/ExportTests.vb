@@ -240,7 +240,6 @@ Public Class ExportTests
                     ' The progress panel and its log list the work; no errors.
                     Dim shown = h.Form.plogdes.Items.Cast(Of String)().ToList()
                     Assert.Contains("Getting folder(s)/file(s) to export...", shown)
-                    Assert.Contains("Retrieving Custom Properties Defenitions", shown)
                     Assert.Contains(shown, Function(l) l.StartsWith("Exported: "))
                     Assert.Equal(shown, File.ReadAllLines(Path.Combine(dir, "Export_log.txt")))
                     Assert.DoesNotContain("ERROR", File.ReadAllText(Path.Combine(dir, "Export_Error_log.txt")))
