@@ -490,12 +490,16 @@ Partial Public Class Form1
             End Select
             outcome = Nothing
         Catch ex As Exception
-            Me.Cursor = Cursors.Default
-            MsgBox("Unable to retrieve folders")
+            Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf showfoldererror))
         Finally
             server = Nothing
         End Try
 
+    End Sub
+
+    Private Sub showfoldererror()
+        Me.Cursor = Cursors.Default
+        MsgBox("Unable to retrieve folders")
     End Sub
 
     Private Sub foldanddocs_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles foldanddocs.RunWorkerCompleted
@@ -589,10 +593,12 @@ Partial Public Class Form1
             End If
             cli.Expand()
         End If
-        exportpan.Enabled = True
-        menustrip.Enabled = True
-        preload.Visible = False
-        preload.SendToBack()
+        If Not loadcpp.IsBusy Then
+            exportpan.Enabled = True
+            menustrip.Enabled = True
+            preload.Visible = False
+            preload.SendToBack()
+        End If
         emaintree.Focus()
     End Sub
 
@@ -691,6 +697,7 @@ Partial Public Class Form1
             End Select
             outcome = Nothing
         Catch ex As Exception
+            Throw
         Finally
             server = Nothing
         End Try
@@ -705,10 +712,14 @@ Partial Public Class Form1
     End Sub
 
     Private Sub loadcpp_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles loadcpp.RunWorkerCompleted
-        exportpan.Enabled = True
-        menustrip.Enabled = True
-        preload.Visible = False
-        If cpli.Nodes.Count > 0 Then
+        If Not foldanddocs.IsBusy Then
+            exportpan.Enabled = True
+            menustrip.Enabled = True
+            preload.Visible = False
+        End If
+        If e.Error IsNot Nothing Then
+            MsgBox("Unable to retrieve Custom Properties." & Environment.NewLine & Environment.NewLine & e.Error.Message)
+        ElseIf cpli.Nodes.Count > 0 Then
             'load the nodes
             Dim tsi As ToolStripMenuItem
 
@@ -846,6 +857,7 @@ Partial Public Class Form1
             End If
             outcome = Nothing
         Catch ex As Exception
+            MsgBox("Unable to retrieve Custom Properties.")
         Finally
             server = Nothing
         End Try
