@@ -97,12 +97,9 @@ Partial Public Class Form1
             searchloc = searchloc.Split("%")(0)
             searchname = sfdname.Text
             searchdate = sdatecrit.SelectedIndex.ToString
-            sdate1 = sdatefrom.Value.ToShortDateString
-            ' Only correct when the short date is day/month/year with "/" separators; it is
-            ' reordered to year-month-day, e.g. "05/03/2024" becomes "2024-03-05".
-            sdate1 = sdate1.Split("/")(2) & "-" & sdate1.Split("/")(1) & "-" & sdate1.Split("/")(0)
-            sdate2 = sdateto.Value.ToShortDateString
-            sdate2 = sdate2.Split("/")(2) & "-" & sdate2.Split("/")(1) & "-" & sdate2.Split("/")(0)
+            ' Dates are written as year-month-day, e.g. 5 March 2024 becomes "2024-03-05".
+            sdate1 = sdatefrom.Value.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
+            sdate2 = sdateto.Value.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
             'cp
             spsetname = cpselec.Tag
             'criteria
@@ -257,6 +254,7 @@ Partial Public Class Form1
                 sxml.DocumentElement.AppendChild(selm)
             End If
             'fire msg
+            srestree = New TreeView
             srv = New pririvik.Srv
             srv.Url = ircurrenturl
             Dim relm As XmlElement = srv.Search(irauth, sxml.OuterXml, "DOCUMENTNAME", True)
@@ -309,9 +307,11 @@ Partial Public Class Form1
                     tn.Tag = docpath & "%AA"
                 Next
             Else
+                MsgBox("Error:" & relm.GetAttribute("error") & Environment.NewLine & "Please try again or contact support")
             End If
             relm = Nothing
         Catch ex As Exception
+            MsgBox("Error:" & ex.Message & Environment.NewLine & "Please try again or contact support")
         Finally
             srv = Nothing
         End Try
@@ -611,6 +611,8 @@ Partial Public Class Form1
                             exfilescc = eofilescc.Checked
                             exfilesdel = eodelfiles.Checked
                             exfilesversion = eoversions.Checked
+                        Else
+                            exfiles = False
                         End If
                         '//fire export
                         exportpan.Enabled = False

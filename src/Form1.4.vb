@@ -166,6 +166,7 @@ Partial Public Class Form1
     ''' filepath1 is either a server path or "~D" followed by a document ID.
     ''' </summary>
     Private Sub singlefilesdownload(filepath1 As String)
+        If Not exfiles Then Return
         Dim ir As New pririvik.Srv
         ir.Url = ircurrenturl
         Dim results As XmlElement = ir.GetDocument(irauth, filepath1, True, False, False, exfilesversion)

@@ -136,6 +136,7 @@ Partial Public Class Form1
                     End If
                 Next
                 For Each h As XmlElement In xxourint.GetElementsByTagName("document")
+                    If Not exfiles Then Exit For
                     Dim ffname As String = h.GetAttribute("Name")
                     Dim ssname As String = ffname
                     ' Each pass turns a run of n spaces into ceil(n/2), so five passes reduce runs
@@ -358,6 +359,7 @@ Partial Public Class Form1
     ''' folder.
     ''' </summary>
     Private Sub getfilestoexport1(pririvikpath As String)
+        If Not exfiles Then Return
         If Not pririvikpath.StartsWith("\") Then pririvikpath = "\" & pririvikpath
         Dim filecounter = 0
         ' -1 keeps the loop running until the first successful page supplies itemcount. The loop
