@@ -209,9 +209,9 @@ Partial Public Class Form1
                             Next
                         End If
                     End If
-                    ' The implicit conversion throws for a Size above Integer.MaxValue
-                    ' (2,147,483,647), and the outer Catch ends the page.
-                    Dim xsize As Integer = h.GetAttribute("Size")
+                    ' A Size above Integer.MaxValue (2,147,483,647) is passed on as
+                    ' Integer.MaxValue.
+                    Dim xsize As Integer = CInt(Math.Min(CLng(h.GetAttribute("Size")), CLng(Integer.MaxValue)))
                     Dim x1 As String = tpath.Split("\")(1)
                     Dim fpath1 As String = tpath.Remove(0, x1.Length + 1)
                     Dim xy = xxexportfiless.CreateElement("document")
@@ -257,8 +257,9 @@ Partial Public Class Form1
                 Next
 
             Else
-                ' A failed page only sets the message; exlastpage keeps its previous value.
+                ' A failed page sets the message and ends the paging.
                 curmessage = "ERROR(SR):" & xxourint.GetAttribute("error")
+                exlastpage = "TRUE"
             End If
             xxourint = Nothing
         Catch ex As Exception
@@ -294,9 +295,9 @@ Partial Public Class Form1
             xaatt.SetAttribute("VALUE", folderpath1)
             xdoccc.DocumentElement.AppendChild(xaatt)
         End If
-        Dim attval As String = "<ATTR NAME=" & Chr(34) & cpfield & Chr(34) &
+        Dim attval As String = "<ATTR NAME=" & Chr(34) & System.Security.SecurityElement.Escape(cpfield) & Chr(34) &
                                             " OPERATOR=" & Chr(34) & "EQ" & Chr(34) &
-                                            " VALUE=" & Chr(34) & cpvalue & Chr(34) & "/>"
+                                            " VALUE=" & Chr(34) & System.Security.SecurityElement.Escape(cpvalue) & Chr(34) & "/>"
         xaatt = xdoccc.CreateElement("ITEM")
         xaatt.SetAttribute("NAME", "PROPERTYSETNAME")
         xaatt.SetAttribute("VALUE", cpname)
@@ -321,6 +322,7 @@ Partial Public Class Form1
                     Next
                 Else
                     curmessage = "ERROR(SR):" & result.GetAttribute("error")
+                    Exit Do
                 End If
             Loop
         Else
@@ -416,7 +418,7 @@ Partial Public Class Form1
                             ' A path that is only the domain, e.g. "\Dom", leaves xpath empty, so
                             ' the full path is used.
                             If xpath = "" Then xpath = pririvikpath
-                            Dim xsize As Integer = ffmsc1.GetAttribute("Size")
+                            Dim xsize As Integer = CInt(Math.Min(CLng(ffmsc1.GetAttribute("Size")), CLng(Integer.MaxValue)))
 
                             Dim xy = xxexportfiless.CreateElement("document")
                             xy.SetAttribute("Name", fname1)
@@ -459,11 +461,16 @@ Partial Public Class Form1
                         End If
                     Next
                 Else
+                    Exit Do
                 End If
                 xele = Nothing
             Loop
         Catch ex As Exception
             Dim xx As String = ""
+            curmessage = "ERROR(FP): " & ex.Message
+            curitemexport = pririvikpath
+            exportwork.ReportProgress(plfoldercount)
+            Thread.Sleep(100)
         Finally
             irrouter = Nothing
         End Try
@@ -550,9 +557,12 @@ Partial Public Class Form1
             If IsArray(dlfile) Then
                 Dim wdoc1 As FileStream = New FileStream(slocalfile, FileMode.Create, FileAccess.ReadWrite)
                 Dim bwdoc1 As BinaryWriter = New BinaryWriter(wdoc1)
-                bwdoc1.Write(dlfile)
-                bwdoc1.Close()
-                wdoc1.Close()
+                Try
+                    bwdoc1.Write(dlfile)
+                Finally
+                    bwdoc1.Close()
+                    wdoc1.Close()
+                End Try
                 bwdoc1 = Nothing
                 wdoc1 = Nothing
                 If My.Computer.FileSystem.FileExists(slocalfile) Then
@@ -618,9 +628,12 @@ Partial Public Class Form1
             If IsArray(dfile) Then
                 Dim wdoc1 As FileStream = New FileStream(sabeloc, FileMode.Create, FileAccess.ReadWrite)
                 Dim bwdoc1 As BinaryWriter = New BinaryWriter(wdoc1)
-                bwdoc1.Write(dfile)
-                bwdoc1.Close()
-                wdoc1.Close()
+                Try
+                    bwdoc1.Write(dfile)
+                Finally
+                    bwdoc1.Close()
+                    wdoc1.Close()
+                End Try
                 bwdoc1 = Nothing
                 wdoc1 = Nothing
                 ' LName and LPath are set only once the file is confirmed on disk.
