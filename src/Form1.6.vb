@@ -14,6 +14,7 @@ Partial Public Class Form1
 
 
     Private Sub exportwork_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles exportwork.ProgressChanged
+        Dim curmessage As String = If(TypeOf e.UserState Is String, CStr(e.UserState), Me.curmessage)
 
 
         ' A message holding "¬" is a not-found item. The text after the first "¬" is appended to
@@ -268,18 +269,18 @@ Partial Public Class Form1
                 For Each cmdoutp As XmlElement In zrn.GetElementsByTagName("Comments")
                     For Each dcmtcommms As XmlElement In cmdoutp.GetElementsByTagName("Comment")
 
-                        Dim coutp As String = """" & ninfos & """,""" & dcmtcommms.InnerText & """,""" & dcmtcommms.GetAttribute("CommentDate") & """,""" & dcmtcommms.GetAttribute("AuthorName") & """,""" & dcmtcommms.GetAttribute("AuthorID") & """,""" + saveppatg + """"
+                        Dim coutp As String = """" & ninfos & """,""" & dcmtcommms.InnerText.Replace("""", """""") & """,""" & dcmtcommms.GetAttribute("CommentDate") & """,""" & dcmtcommms.GetAttribute("AuthorName") & """,""" & dcmtcommms.GetAttribute("AuthorID") & """,""" + saveppatg + """"
                         wcc.WriteLine(coutp)
                     Next
                 Next
 
             Else
                 curmessage = "ERROR(Retriving Comments): " + zrn.Attributes("error").Value
-                exportwork.ReportProgress(plfoldercount)
+                exportwork.ReportProgress(plfoldercount, curmessage)
 
-                ' ReportProgress only posts to the UI thread, and ProgressChanged reads the shared
-                ' curmessage field later. The pause gives it time to read this message before the
-                ' next one overwrites the field.
+                ' ReportProgress only posts to the UI thread, so the message is passed with it
+                ' rather than read later from the shared curmessage field. The pause gives the
+                ' UI thread time to handle it.
                 Thread.Sleep(100)
             End If
             zrn = Nothing
@@ -310,6 +311,7 @@ Partial Public Class Form1
                 Dim itscx As Integer = xxexportfiless.GetElementsByTagName("folder").Count
                 If itscx > 0 And exfoldersdel Then
                     Dim wffds As New StreamWriter(exsaveloc + "\FoldersDeleted.txt", False)
+                    Try
                     For Each fl As XmlElement In xxexportfiless.GetElementsByTagName("folder")
                         Dim shpatyy As String = fl.GetAttribute("DomainName") + fl.GetAttribute("Path")
                         ' Folder paths are DomainName plus Path, with a trailing backslash
@@ -320,12 +322,15 @@ Partial Public Class Form1
                         wffds.WriteLine(shpatyy)
 
                     Next
+                    Finally
                     wffds.Close()
+                    End Try
                 End If
 
                 Dim itscf As Integer = xxexportfiless.GetElementsByTagName("document").Count
                 If itscf > 0 And exfilesdel Then
                     Dim wffds As New StreamWriter(exsaveloc + "\FilesDeleted.txt", False)
+                    Try
                     For Each fl As XmlElement In xxexportfiless.GetElementsByTagName("document")
 
                         Dim shpatyy As String = fl.GetAttribute("Path")
@@ -353,7 +358,9 @@ Partial Public Class Form1
 
 
                     Next
+                    Finally
                     wffds.Close()
+                    End Try
                 End If
 
                 ' This runs after both loops, so everything moved above is removed together with
@@ -368,9 +375,11 @@ Partial Public Class Form1
                 Thread.Sleep(100)
             End If
         Catch ex As Exception
-
+            curmessage = "ERROR(DEL): " + ex.Message
+            exportwork.ReportProgress(plfoldercount, curmessage)
+            Thread.Sleep(100)
         End Try
-        ' The separator is reported on every path, including after a swallowed exception.
+        ' The separator is reported on every path, including after an exception.
         curmessage = "----------------------------------------------------------------------"
         exportwork.ReportProgress(plfoldercount)
     End Sub
@@ -393,7 +402,9 @@ Partial Public Class Form1
             End If
             propsetdef = Nothing
         Catch ex As Exception
-
+            curmessage = "ERROR(CP): " + ex.Message
+            exportwork.ReportProgress(plfoldercount, curmessage)
+            Thread.Sleep(100)
         End Try
 
     End Sub
@@ -540,9 +551,7 @@ Partial Public Class Form1
             End If
             irtress = Nothing
         Catch ex As Exception
-            Me.Cursor = Cursors.Default
-
-            MsgBox("Unable to retrieve folders")
+            Me.Invoke(New MethodInvoker(AddressOf showfoldererror))
         Finally
 
         End Try
@@ -638,8 +647,8 @@ Partial Public Class Form1
                             Dim odpt As String = Path.GetDirectoryName(shpatyy)
 
 
-                            If odpt.EndsWith(nmeeeav & "\") Then
-                                odpt = odpt.Remove(odpt.Length - 1, 1)
+                            If shpatyy.EndsWith(nmeeeav & "\") Then
+                                odpt = shpatyy.Remove(shpatyy.Length - 1, 1)
                                 fl.SetAttribute("Path", odpt)
                             End If
 
