@@ -26,6 +26,7 @@ Partial Public Class Form1
                 If file01.Length > (2 * 1024 * 1024) Then 'more then 2MB
                     Dim ir_obj As pririvik.Srv
                     Dim objcrc32 As CRC32
+                    Dim fs As FileStream = Nothing
                     Try
                         If File.Exists(localpath) Then
                             Dim bytebuffer() As Byte
@@ -40,7 +41,7 @@ Partial Public Class Form1
                                 ' requested; reads and the last-chunk test use the size it
                                 ' returns.
                                 chunksize = Integer.Parse(result.GetAttribute("ChunkSize"))
-                                Dim fs As New FileStream(localpath, FileMode.Open, FileAccess.ReadWrite)
+                                fs = New FileStream(localpath, FileMode.Open, FileAccess.Read)
                                 Dim readstream As BinaryReader = New BinaryReader(fs)
                                 Dim bytesread As Integer = 0
                                 ' Files of 2 GB or more do not fit an Integer, so CInt throws here
@@ -104,10 +105,12 @@ Partial Public Class Form1
                                 fs = Nothing
                                 ' The chunks held by the handler become the document at irpath
                                 ' only with this call.
-                                Dim result2 As System.Xml.XmlElement = ir_Srv.UploadDocumentWithHandler(irauth, irpath, uplhandler)
-                                If result2.Attributes("success").Value.ToUpperInvariant = "TRUE" Then
-                                    cupload1 = "OK"
-                                Else : cupload1 = "ERROR(UiR): " & result2.GetAttribute("error")
+                                If cupload1 = "OK" Then
+                                    Dim result2 As System.Xml.XmlElement = ir_Srv.UploadDocumentWithHandler(irauth, irpath, uplhandler)
+                                    If result2.Attributes("success").Value.ToUpperInvariant = "TRUE" Then
+                                        cupload1 = "OK"
+                                    Else : cupload1 = "ERROR(UiR): " & result2.GetAttribute("error")
+                                    End If
                                 End If
                             Else : cupload1 = "ERROR(UiR): " & result.GetAttribute("error")
                             End If
@@ -120,6 +123,7 @@ Partial Public Class Form1
                     Finally
                         objcrc32 = Nothing
                         ir_obj = Nothing
+                        If fs IsNot Nothing Then fs.Close()
                     End Try
                 Else
                     Dim arr_FileByte As Byte()
@@ -161,11 +165,12 @@ Partial Public Class Form1
                 If lastchunk = True Then ReturnedFileCRC = Integer.Parse(Result.GetAttribute("filehexcrc"), System.Globalization.NumberStyles.HexNumber)
                 Return True 'With Success
             End If
-            ' A failed chunk is resent only when the server sets tryagain; any other failure
-            ' stores the server error in cupload1 for the caller.
-            If Result.GetAttribute("tryagain") = "true" Then tryagain = True Else cupload1 = "ERROR(UiR): " & Result.GetAttribute("error")
+            ' A failed chunk is resent only when the server sets tryagain; the server error is
+            ' stored in errmessage for the caller.
+            errmessage = "ERROR(UiR): " & Result.GetAttribute("error")
+            If Result.GetAttribute("tryagain") = "true" Then tryagain = True
         Catch ex As Exception
-            cupload1 = ex.Message
+            errmessage = ex.Message
         Finally
             Result = Nothing
         End Try
