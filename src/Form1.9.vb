@@ -46,7 +46,7 @@ Partial Public Class Form1
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
 
         ' Each line holds one bare document ID. The "~D" prefix is added in deleversion.
-        Dim txtfile As New System.IO.StreamReader("d:\1ver.txt")
+        Using txtfile As New System.IO.StreamReader("d:\1ver.txt")
         Dim line As String
         While txtfile.EndOfStream = False
             line = txtfile.ReadLine
@@ -54,6 +54,7 @@ Partial Public Class Form1
 
 
         End While
+        End Using
 
 
         MsgBox("OK")
@@ -73,16 +74,23 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
         Dim filelist As String = "d:\todel.csv"
-        Dim txtfile As New System.IO.StreamReader(filelist)
+        Dim errs As New System.Text.StringBuilder()
+        Using txtfile As New System.IO.StreamReader(filelist)
         Dim line As String
         While txtfile.EndOfStream = False
             line = txtfile.ReadLine
-            deletefilePUGER(line)
+            Dim res As String = deletefilePUGER(line)
+            If res <> "NO" Then errs.AppendLine(line & ": " & res)
 
 
         End While
         txtfile.Close()
-        MsgBox("OK")
+        End Using
+        If errs.Length = 0 Then
+            MsgBox("OK")
+        Else
+            MsgBox(errs.ToString())
+        End If
     End Sub
     Public Function deletefilePUGER(ByVal docid As String) As String
         ' Returns "NO" on success, otherwise the server's error text.
