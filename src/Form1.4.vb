@@ -259,9 +259,9 @@ Partial Public Class Form1
                     filedownload = filedownload.Replace(".email", ".eml")
                 End If
                 curitemexport = downloadfilepath1
-                ' Size is converted to Integer; a value above 2,147,483,647 throws
-                ' OverflowException.
-                Dim filesizedd As Integer = document.GetAttribute("Size")
+                ' A Size above Integer.MaxValue (2,147,483,647) is passed on as
+                ' Integer.MaxValue.
+                Dim filesizedd As Integer = CInt(Math.Min(CLng(document.GetAttribute("Size")), CLng(Integer.MaxValue)))
                 ''To Export
                 Dim domainname As String() = downloadfilepath.Split("\")
                 Dim newdocpath As String = fullpath.Remove(0, domainname(1).Length + 1)
