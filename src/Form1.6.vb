@@ -178,7 +178,7 @@ Partial Public Class Form1
 
             If atbsex.Name = "RowNbr" Then
             Else
-                chfinde += """,""" + atbsex.Value.ToString
+                chfinde += """,""" + atbsex.Value.ToString.Replace("""", """""")
             End If
 
         Next
@@ -222,7 +222,7 @@ Partial Public Class Form1
         For Each atbsex As XmlAttribute In xpsetxml.Attributes
             If atbsex.Name = "RowNbr" Then
             Else
-                chfinde += """,""" + atbsex.Value.ToString
+                chfinde += """,""" + atbsex.Value.ToString.Replace("""", """""")
             End If
         Next
         chfinde += """,""" + saveppatg + """"
