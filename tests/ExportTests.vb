@@ -247,6 +247,18 @@ Public Class ExportTests
                     Assert.False(h.Form.exportprogressp.Visible)
                     Assert.True(h.Form.exportpan.Enabled)
                     Assert.Empty(h.Messages)
+
+                    ' Without folder info the folder's own files come too, flat; without files, only the folders.
+                    h.Form.eofolders.Checked = False
+                    dir = Export(h, Directory.CreateDirectory(Path.Combine(h.Root, "out2")).FullName)
+                    Assert.Equal({q1 & ".pdf", q2 & ".pdf", notes & ".txt", q3 & ".doc"}.OrderBy(Function(f) f, StringComparer.Ordinal), ExportedFiles(dir))
+                    h.Form.pcloseb.PerformClick()
+                    h.Form.eofolders.Checked = True
+                    h.Form.eofiles.Checked = False
+                    dir = Export(h, Directory.CreateDirectory(Path.Combine(h.Root, "out3")).FullName)
+                    Assert.Empty(ExportedFiles(dir))
+                    Assert.Equal({"Reports", "Archive"}, Names(Manifest(dir), "folder"))
+                    Assert.Empty(Names(Manifest(dir), "document"))
                 End Sub)
         End Using
     End Sub
@@ -340,9 +352,10 @@ Public Class ExportTests
         Using h As New Harness()
             h.StoreReports()
             h.AddPropertyRow("\Alpha\Letters\report letter.doc", "Invoice", "Customer=Acme Ltd")
+            h.AddPropertyRow("\Alpha\Reports\Archive\q3 report.doc", "Invoice", "Customer=Smith & ""Sons""")
             Dim id = Function(p As String) h.Server.Store.FindDocument("Alpha\" & p).Id.ToString()
             Dim list = Path.Combine(h.Root, "customers.txt")
-            File.WriteAllLines(list, {"CP_Invoice_Customer_\Alpha\Reports", "Acme Ltd", "Nobody", "Globex"})
+            File.WriteAllLines(list, {"CP_Invoice_Customer_\Alpha\Reports", "Acme Ltd", "Nobody", "Globex", "Smith & ""Sons"""})
             Dim saveTo = Path.Combine(h.Root, "out")
             Directory.CreateDirectory(saveTo)
             h.Run(
@@ -352,8 +365,9 @@ Public Class ExportTests
                     UseTextFile(h, list)
                     Dim dir = Export(h, saveTo)
                     ' Only the matches in the named folder: the letter has Acme Ltd too but lies elsewhere.
-                    Assert.Equal({"Alpha\Reports\" & id("Reports\q1 report.pdf") & ".pdf", "Alpha\Reports\" & id("Reports\q2 report.pdf") & ".pdf"}, ExportedFiles(dir))
-                    Assert.Equal({"q1 report.pdf", "q2 report.pdf"}, Names(Manifest(dir), "document"))
+                    ' A value with "&" and quotes is matched as written.
+                    Assert.Equal({"Alpha\Reports\" & id("Reports\q1 report.pdf") & ".pdf", "Alpha\Reports\" & id("Reports\q2 report.pdf") & ".pdf", "Alpha\Reports\Archive\" & id("Reports\Archive\q3 report.doc") & ".doc"}, ExportedFiles(dir))
+                    Assert.Equal({"q1 report.pdf", "q2 report.pdf", "q3 report.doc"}, Names(Manifest(dir), "document"))
                     Assert.Equal({"Nobody"}, File.ReadAllLines(Path.Combine(dir, "Export_Error_log_Count.txt")))
                     Assert.Contains("1 items not found.", File.ReadAllLines(Path.Combine(dir, "Export_Error_log.txt")))
                     Assert.Empty(h.Messages)

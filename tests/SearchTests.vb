@@ -116,6 +116,13 @@ Public Class SearchTests
                     h.Form.sdatefrom.Value = #7/10/2024#
                     h.Search()
                     Assert.Equal({"q3 report.doc"}, Column(h, 0))
+                    ' The same date where short dates put the month first.
+                    Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                    h.Search()
+                    Threading.Thread.CurrentThread.CurrentCulture = culture
+                    Assert.Empty(h.Messages)
+                    Assert.Equal({"q3 report.doc"}, Column(h, 0))
 
                     ' One property field: text contains, a date field on or after.
                     h.Form.sdatecrit.SelectedIndex = 4
