@@ -47,13 +47,13 @@ Partial Public Class Form1
 
         ' Each line holds one bare document ID. The "~D" prefix is added in deleversion.
         Using txtfile As New System.IO.StreamReader("d:\1ver.txt")
-        Dim line As String
-        While txtfile.EndOfStream = False
-            line = txtfile.ReadLine
-            deleversion(line)
+            Dim line As String
+            While txtfile.EndOfStream = False
+                line = txtfile.ReadLine
+                deleversion(line)
 
 
-        End While
+            End While
         End Using
 
 
@@ -76,15 +76,15 @@ Partial Public Class Form1
         Dim filelist As String = "d:\todel.csv"
         Dim errs As New System.Text.StringBuilder()
         Using txtfile As New System.IO.StreamReader(filelist)
-        Dim line As String
-        While txtfile.EndOfStream = False
-            line = txtfile.ReadLine
-            Dim res As String = deletefilePUGER(line)
-            If res <> "NO" Then errs.AppendLine(line & ": " & res)
+            Dim line As String
+            While txtfile.EndOfStream = False
+                line = txtfile.ReadLine
+                Dim res As String = deletefilePUGER(line)
+                If res <> "NO" Then errs.AppendLine(line & ": " & res)
 
 
-        End While
-        txtfile.Close()
+            End While
+            txtfile.Close()
         End Using
         If errs.Length = 0 Then
             MsgBox("OK")

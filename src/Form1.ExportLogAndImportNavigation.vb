@@ -312,18 +312,18 @@ Partial Public Class Form1
                 If itscx > 0 And exfoldersdel Then
                     Dim wffds As New StreamWriter(exsaveloc + "\FoldersDeleted.txt", False)
                     Try
-                    For Each fl As XmlElement In xxexportfiless.GetElementsByTagName("folder")
-                        Dim shpatyy As String = fl.GetAttribute("DomainName") + fl.GetAttribute("Path")
-                        ' Folder paths are DomainName plus Path, with a trailing backslash
-                        ' dropped.
-                        If shpatyy.EndsWith("\") Then shpatyy = shpatyy.Remove(shpatyy.Length - 1, 1)
+                        For Each fl As XmlElement In xxexportfiless.GetElementsByTagName("folder")
+                            Dim shpatyy As String = fl.GetAttribute("DomainName") + fl.GetAttribute("Path")
+                            ' Folder paths are DomainName plus Path, with a trailing backslash
+                            ' dropped.
+                            If shpatyy.EndsWith("\") Then shpatyy = shpatyy.Remove(shpatyy.Length - 1, 1)
 
-                        Dim mvflddel As XmlElement = dllflds.Move(irauth, shpatyy, dllfldr)
-                        wffds.WriteLine(shpatyy)
+                            Dim mvflddel As XmlElement = dllflds.Move(irauth, shpatyy, dllfldr)
+                            wffds.WriteLine(shpatyy)
 
-                    Next
+                        Next
                     Finally
-                    wffds.Close()
+                        wffds.Close()
                     End Try
                 End If
 
@@ -331,35 +331,35 @@ Partial Public Class Form1
                 If itscf > 0 And exfilesdel Then
                     Dim wffds As New StreamWriter(exsaveloc + "\FilesDeleted.txt", False)
                     Try
-                    For Each fl As XmlElement In xxexportfiless.GetElementsByTagName("document")
+                        For Each fl As XmlElement In xxexportfiless.GetElementsByTagName("document")
 
-                        Dim shpatyy As String = fl.GetAttribute("Path")
-                        Dim nmeeeav As String = fl.GetAttribute("Name")
-                        ' The name is cut from the end of the path to leave its parent. For
-                        ' example, Path "\Docs\a.pdf" with Name "a.pdf" becomes "Docs\", and the
-                        ' target is "\infoExport_Delete\infoExportDeleted_X\Docs\".
-                        shpatyy = shpatyy.Remove(shpatyy.Length - nmeeeav.Length, nmeeeav.Length)
-                        If shpatyy.StartsWith("\") Then shpatyy = shpatyy.Remove(0, 1)
-                        Dim odpt As String = fl.GetAttribute("DomainName") + "\" + shpatyy
-                        shpatyy = dllfldr & shpatyy
-                        Dim createpath As XmlElement = dllflds.CreateFolder(irauth, shpatyy)
+                            Dim shpatyy As String = fl.GetAttribute("Path")
+                            Dim nmeeeav As String = fl.GetAttribute("Name")
+                            ' The name is cut from the end of the path to leave its parent. For
+                            ' example, Path "\Docs\a.pdf" with Name "a.pdf" becomes "Docs\", and the
+                            ' target is "\infoExport_Delete\infoExportDeleted_X\Docs\".
+                            shpatyy = shpatyy.Remove(shpatyy.Length - nmeeeav.Length, nmeeeav.Length)
+                            If shpatyy.StartsWith("\") Then shpatyy = shpatyy.Remove(0, 1)
+                            Dim odpt As String = fl.GetAttribute("DomainName") + "\" + shpatyy
+                            shpatyy = dllfldr & shpatyy
+                            Dim createpath As XmlElement = dllflds.CreateFolder(irauth, shpatyy)
 
-                        Dim shpatyysdg As String = odpt + nmeeeav
-                        Dim mvflddel As XmlElement = dllflds.Move(irauth, shpatyysdg, shpatyy)
-                        ' On a failed move, the path is retried with every ".eml" replaced by
-                        ' ".email". The original path is logged whether or not either move
-                        ' succeeded.
-                        If mvflddel.GetAttribute("success").ToLower = "false" Then
-                            Dim shpatyysdgnm As String = shpatyysdg
-                            shpatyysdgnm = shpatyysdgnm.Replace(".eml", ".email")
-                            mvflddel = dllflds.Move(irauth, shpatyysdgnm, shpatyy)
-                        End If
-                        wffds.WriteLine(shpatyysdg)
+                            Dim shpatyysdg As String = odpt + nmeeeav
+                            Dim mvflddel As XmlElement = dllflds.Move(irauth, shpatyysdg, shpatyy)
+                            ' On a failed move, the path is retried with every ".eml" replaced by
+                            ' ".email". The original path is logged whether or not either move
+                            ' succeeded.
+                            If mvflddel.GetAttribute("success").ToLower = "false" Then
+                                Dim shpatyysdgnm As String = shpatyysdg
+                                shpatyysdgnm = shpatyysdgnm.Replace(".eml", ".email")
+                                mvflddel = dllflds.Move(irauth, shpatyysdgnm, shpatyy)
+                            End If
+                            wffds.WriteLine(shpatyysdg)
 
 
-                    Next
+                        Next
                     Finally
-                    wffds.Close()
+                        wffds.Close()
                     End Try
                 End If
 

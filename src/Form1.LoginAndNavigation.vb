@@ -490,7 +490,7 @@ Partial Public Class Form1
             End Select
             outcome = Nothing
         Catch ex As Exception
-            Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf showfoldererror))
+            Me.Invoke(New MethodInvoker(AddressOf showfoldererror))
         Finally
             server = Nothing
         End Try
