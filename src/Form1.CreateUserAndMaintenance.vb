@@ -45,12 +45,12 @@ Partial Public Class Form1
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
 
-        ' Each line holds one bare document ID. The "~D" prefix is added in deleversion.
+        ' Each line holds one bare document ID. The "~D" prefix is added in deleteversion.
         Using txtfile As New System.IO.StreamReader("d:\1ver.txt")
             Dim line As String
             While txtfile.EndOfStream = False
                 line = txtfile.ReadLine
-                deleversion(line)
+                deleteversion(line)
 
 
             End While
@@ -60,7 +60,7 @@ Partial Public Class Form1
         MsgBox("OK")
 
     End Sub
-    Private Sub deleversion(ByVal docid As String)
+    Private Sub deleteversion(ByVal docid As String)
         Dim newdel As New infoExport.pririvik.Srv()
         newdel.Url = ircurrenturl
         Dim usrget = CType(newdel.DeleteDocumentVersion(irauth, "~D" + docid, "1000000"), XmlElement)
@@ -79,7 +79,7 @@ Partial Public Class Form1
             Dim line As String
             While txtfile.EndOfStream = False
                 line = txtfile.ReadLine
-                Dim res As String = deletefilePUGER(line)
+                Dim res As String = purgefile(line)
                 If res <> "NO" Then errs.AppendLine(line & ": " & res)
 
 
@@ -92,9 +92,9 @@ Partial Public Class Form1
             MsgBox(errs.ToString())
         End If
     End Sub
-    Public Function deletefilePUGER(ByVal docid As String) As String
+    Public Function purgefile(ByVal docid As String) As String
         ' Returns "NO" on success, otherwise the server's error text.
-        deletefilePUGER = "NO"
+        purgefile = "NO"
 
         Dim newdel As New infoExport.pririvik.Srv()
         newdel.Url = ircurrenturl
@@ -103,7 +103,7 @@ Partial Public Class Form1
         If usrget.GetAttribute("success").ToLower = "true" Then
 
         Else
-            deletefilePUGER = usrget.GetAttribute("error")
+            purgefile = usrget.GetAttribute("error")
         End If
     End Function
 

@@ -41,17 +41,17 @@ Partial Public Class Form1
                         Dim xxeldrt As XmlElement = xxeldrtre.FirstChild
                         Dim getname As String = xxeldrt.GetAttribute("Name")
                         Dim getpath As String = xxeldrt.GetAttribute("Path")
-                        If Not foldlistasall.Items.Contains(getpath) Then foldlistasall.Items.Add(getpath)
+                        If Not foldershandled.Items.Contains(getpath) Then foldershandled.Items.Add(getpath)
                         ' Server paths start with "\", so element 1 of the split is the domain.
                         ' Example: "\Dom\A\B" gives xdom "Dom" and xpath "\A\B". A path with no
                         ' "\" throws here, and the outer Catch reports ERROR(SR2).
                         Dim xdom As String = getpath.Split("\")(1)
                         Dim xpath As String = getpath.Remove(0, xdom.Length + 1)
                         Dim getdesc As String = xxeldrt.GetAttribute("Description")
-                        Dim xy = xxexportfiless.CreateElement("folder")
+                        Dim xy = exportmanifest.CreateElement("folder")
                         xy.SetAttribute("Name", getname)
                         xy.SetAttribute("DomainName", xdom)
-                        xy.SetAttribute("Path", replavefslah1(xpath))
+                        xy.SetAttribute("Path", replaceslashes(xpath))
                         xy.SetAttribute("Description", getdesc)
                         xy.SetAttribute("FolderID", xxeldrt.GetAttribute("FolderID"))
                         'folder path
@@ -66,12 +66,12 @@ Partial Public Class Form1
                             Next
                             xy.InnerXml = xxeldrt.GetElementsByTagName("Propertysets").Item(0).OuterXml
                         End If
-                        xxexportfiless.DocumentElement.AppendChild(xy)
-                        getfilestoexport1(checknoeforlr.Tag)
+                        exportmanifest.DocumentElement.AppendChild(xy)
+                        exportfolderfiles(checknoeforlr.Tag)
                     End If
                 Else
                     createlocalfolders(checknoeforlr.Tag)
-                    getfilestoexport1(checknoeforlr.Tag)
+                    exportfolderfiles(checknoeforlr.Tag)
                 End If
 
             End If
@@ -109,11 +109,11 @@ Partial Public Class Form1
                         Next
                     End If
 
-                    If checkfolder And Not foldlistasall.Items.Contains(getpath) And Not folderlistexport.Contains(getpath) Then
-                        Dim xy = xxexportfiless.CreateElement("folder")
+                    If checkfolder And Not foldershandled.Items.Contains(getpath) And Not folderlistexport.Contains(getpath) Then
+                        Dim xy = exportmanifest.CreateElement("folder")
                         xy.SetAttribute("Name", getname)
                         xy.SetAttribute("DomainName", xdom)
-                        xy.SetAttribute("Path", replavefslah1(xpath))
+                        xy.SetAttribute("Path", replaceslashes(xpath))
                         xy.SetAttribute("Description", getdesc)
                         xy.SetAttribute("FolderID", xxnoe.GetAttribute("FolderID"))
                         If exfolderscp Then
@@ -126,7 +126,7 @@ Partial Public Class Form1
                             Next
                             xy.InnerXml = xxnoe.GetElementsByTagName("Propertysets").Item(0).OuterXml
                         End If
-                        xxexportfiless.DocumentElement.AppendChild(xy)
+                        exportmanifest.DocumentElement.AppendChild(xy)
                         'folder path
                         createlocalfolders(getpath)
                         ' Each path is recorded once, however many pages list it.
@@ -174,13 +174,13 @@ Partial Public Class Form1
                     ' Needed because currentsavefolder & ssname is concatenated without a
                     ' separator.
                     If Not currentsavefolder.EndsWith("\") Then currentsavefolder = currentsavefolder & "\"
-                    currentsavefolder = removedoublepaces1(currentsavefolder)
+                    currentsavefolder = removedoublespaces(currentsavefolder)
                     curitemexport = ffname
-                    ' foldlistasall holds folders already written. A document's parent folder is
+                    ' foldershandled holds folders already written. A document's parent folder is
                     ' fetched and added to the manifest at most once, the first time one of its
                     ' documents is seen.
-                    If Not foldlistasall.Items.Contains(tpath) Then
-                        foldlistasall.Items.Add(tpath)
+                    If Not foldershandled.Items.Contains(tpath) Then
+                        foldershandled.Items.Add(tpath)
                         If exfolderscp Then
                             Dim xxeldrtre As XmlElement = xrouter.GetFolder(irauth, tpath, False, True, False, False)
 
@@ -190,16 +190,16 @@ Partial Public Class Form1
                             Dim xdom As String = getpath.Split("\")(1)
                             Dim xpath As String = getpath.Remove(0, xdom.Length + 1)
                             Dim getdesc As String = xxeldrt.GetAttribute("Description")
-                            Dim xx = xxexportfiless.CreateElement("folder")
+                            Dim xx = exportmanifest.CreateElement("folder")
                             xx.SetAttribute("Name", getname)
                             xx.SetAttribute("DomainName", xdom)
-                            xx.SetAttribute("Path", replavefslah1(xpath))
+                            xx.SetAttribute("Path", replaceslashes(xpath))
                             xx.SetAttribute("Description", getdesc)
                             xx.SetAttribute("FolderID", xxeldrt.GetAttribute("FolderID"))
                             ' A folder reply without a Propertysets element makes Item(0) Nothing
                             ' and throws, which ends the rest of this page.
                             xx.InnerXml = xxeldrt.GetElementsByTagName("Propertysets").Item(0).OuterXml
-                            xxexportfiless.DocumentElement.AppendChild(xx)
+                            exportmanifest.DocumentElement.AppendChild(xx)
                             For Each psets As XmlElement In xxeldrt.GetElementsByTagName("propertyset")
                                 Dim gett = psets.GetAttribute("Name")
                                 If Not psetlist.Items.Contains(gett) Then psetlist.Items.Add(gett)
@@ -214,9 +214,9 @@ Partial Public Class Form1
                     Dim xsize As Integer = CInt(Math.Min(CLng(h.GetAttribute("Size")), CLng(Integer.MaxValue)))
                     Dim x1 As String = tpath.Split("\")(1)
                     Dim fpath1 As String = tpath.Remove(0, x1.Length + 1)
-                    Dim xy = xxexportfiless.CreateElement("document")
+                    Dim xy = exportmanifest.CreateElement("document")
                     xy.SetAttribute("Name", ffname1)
-                    xy.SetAttribute("Path", replavefslah1(fpath1 & "\" & ffname1))
+                    xy.SetAttribute("Path", replaceslashes(fpath1 & "\" & ffname1))
                     xy.SetAttribute("DomainName", x1)
                     xy.SetAttribute("Description", h.GetAttribute("Description"))
                     xy.SetAttribute("FileID", h.GetAttribute("DocumentID"))
@@ -227,8 +227,8 @@ Partial Public Class Form1
                         ' Property sets are copied into the manifest before the download, which
                         ' then adds LName and LPath to the same element.
                         xy.InnerXml = h.GetElementsByTagName("Propertysets").Item(0).OuterXml
-                        xxexportfiless.DocumentElement.AppendChild(xy)
-                        downloadfiless1(tpath, currentsavefolder & ssname, ffname, xy, xsize)
+                        exportmanifest.DocumentElement.AppendChild(xy)
+                        downloadfile(tpath, currentsavefolder & ssname, ffname, xy, xsize)
                         For Each psets As XmlElement In h.GetElementsByTagName("propertyset")
                             ' SYSTBL_EMAIL rows are kept in the manifest XML but are not written
                             ' as file metadata.
@@ -242,13 +242,13 @@ Partial Public Class Form1
                         Next
 
                         If exfilescc Then
-                            savefilecommm(currentsavefolder & ssname, tpath, xy)
+                            savefilecomments(currentsavefolder & ssname, tpath, xy)
                         End If
                     Else
-                        xxexportfiless.DocumentElement.AppendChild(xy)
-                        downloadfiless1(tpath, currentsavefolder & ssname, ffname, xy, xsize)
+                        exportmanifest.DocumentElement.AppendChild(xy)
+                        downloadfile(tpath, currentsavefolder & ssname, ffname, xy, xsize)
                         If exfilescc Then
-                            savefilecommm(currentsavefolder & ssname, tpath, xy)
+                            savefilecomments(currentsavefolder & ssname, tpath, xy)
                         End If
 
                     End If
@@ -345,7 +345,7 @@ Partial Public Class Form1
         ' Example: "Dom\A" becomes "<exsaveloc>\Files\Dom\A".
         If Not z1.StartsWith("\") Then z1 = "\" & z1
         z1 = fpath & z1
-        z1 = removedoublepaces1(z1)
+        z1 = removedoublespaces(z1)
         ' GetFullPath resolves ".." segments, so "\..\x" would land beside Files and is rejected
         ' here.
         If Not isunderfolder(fpath, z1) Then
@@ -360,7 +360,7 @@ Partial Public Class Form1
     ''' Downloads every document directly in one server folder, page by page, into the current save
     ''' folder.
     ''' </summary>
-    Private Sub getfilestoexport1(pririvikpath As String)
+    Private Sub exportfolderfiles(pririvikpath As String)
         If Not exfiles Then Return
         If Not pririvikpath.StartsWith("\") Then pririvikpath = "\" & pririvikpath
         Dim filecounter = 0
@@ -404,13 +404,13 @@ Partial Public Class Form1
                                 currentsavefolder = exsaveloc & "\Files\"
                             End If
                         End If
-                        currentsavefolder = removedoublepaces1(currentsavefolder)
+                        currentsavefolder = removedoublespaces(currentsavefolder)
                         Dim ffmsc As XmlElement = irrouter.GetDocument(irauth, tpath, True, False, False, exfilesversion)
                         If ffmsc.GetAttribute("success") = "true" Then
                             Dim ffmsc1 As XmlElement = ffmsc.FirstChild
 
                             ' The path may use "/" after the domain. Example: "\Dom/Sub" gives
-                            ' xdom "Dom" and xpath "/Sub", which replavefslah1 later turns into
+                            ' xdom "Dom" and xpath "/Sub", which replaceslashes later turns into
                             ' "\Sub".
                             Dim xdom As String = pririvikpath.Split("\")(1)
                             xdom = xdom.Split("/")(0)
@@ -420,17 +420,17 @@ Partial Public Class Form1
                             If xpath = "" Then xpath = pririvikpath
                             Dim xsize As Integer = CInt(Math.Min(CLng(ffmsc1.GetAttribute("Size")), CLng(Integer.MaxValue)))
 
-                            Dim xy = xxexportfiless.CreateElement("document")
+                            Dim xy = exportmanifest.CreateElement("document")
                             xy.SetAttribute("Name", fname1)
-                            xy.SetAttribute("Path", replavefslah1(xpath & "\" & fname1))
+                            xy.SetAttribute("Path", replaceslashes(xpath & "\" & fname1))
                             xy.SetAttribute("DomainName", xdom)
                             xy.SetAttribute("Description", ffmsc1.GetAttribute("Description"))
                             xy.SetAttribute("FileID", ffmsc1.GetAttribute("DocumentID"))
                             If exfilescp Then
 
                                 xy.InnerXml = ffmsc1.GetElementsByTagName("Propertysets").Item(0).OuterXml
-                                xxexportfiless.DocumentElement.AppendChild(xy)
-                                downloadfiless1(tpath, currentsavefolder & "\" & sname, fname, xy, xsize)
+                                exportmanifest.DocumentElement.AppendChild(xy)
+                                downloadfile(tpath, currentsavefolder & "\" & sname, fname, xy, xsize)
                                 For Each psets As XmlElement In ffmsc1.GetElementsByTagName("propertyset")
                                     If psets.GetAttribute("Name") <> "SYSTBL_EMAIL" Then
                                         Dim gett = psets.GetAttribute("Name")
@@ -441,14 +441,14 @@ Partial Public Class Form1
                                     End If
                                 Next
                                 If exfilescc Then
-                                    savefilecommm(currentsavefolder & "\" & sname, tpath, xy)
+                                    savefilecomments(currentsavefolder & "\" & sname, tpath, xy)
                                 End If
                             Else
 
-                                xxexportfiless.DocumentElement.AppendChild(xy)
-                                downloadfiless1(tpath, currentsavefolder & "\" & sname, fname, xy, xsize)
+                                exportmanifest.DocumentElement.AppendChild(xy)
+                                downloadfile(tpath, currentsavefolder & "\" & sname, fname, xy, xsize)
                                 If exfilescc Then
-                                    savefilecommm(currentsavefolder & "\" & sname, tpath, xy)
+                                    savefilecomments(currentsavefolder & "\" & sname, tpath, xy)
                                 End If
                             End If
                             'download file version
@@ -488,7 +488,7 @@ Partial Public Class Form1
     ''' Turns "/" into "\" and collapses runs of spaces. The eight passes reduce runs of up to 256
     ''' spaces to one.
     ''' </summary>
-    Private Function replavefslah1(ts1 As String) As String
+    Private Function replaceslashes(ts1 As String) As String
         ts1 = ts1.Replace("/", "\")
         ts1 = ts1.Replace("/", "\")
         ts1 = ts1.Replace("/", "\")
@@ -536,7 +536,7 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Writes one version to slocalfile. An existing file there is overwritten, unlike
-    ''' downloadfiless1, which picks a new name.
+    ''' downloadfile, which picks a new name.
     ''' </summary>
     Private Sub downloadfileversion(irppaath As String, vnumber As String, slocalfile As String)
         Dim irrouter As New pririvik.Srv
@@ -597,8 +597,8 @@ Partial Public Class Form1
     ''' the manifest element as LName and LPath. Elements without LPath are the documents that did
     ''' not reach disk.
     ''' </summary>
-    Private Sub downloadfiless1(irppaath As String, sabeloc As String, filenna As String, xnnooode5 As XmlElement, sizefile As Integer)
-        sabeloc = replavefslah1(sabeloc)
+    Private Sub downloadfile(irppaath As String, sabeloc As String, filenna As String, xnnooode5 As XmlElement, sizefile As Integer)
+        sabeloc = replaceslashes(sabeloc)
         curmessage = "File: " & filenna
         exportwork.ReportProgress(plfoldercount)
 
@@ -642,7 +642,7 @@ Partial Public Class Form1
                     If x88 Is Nothing Then
                     Else
                         xnnooode5.SetAttribute("LName", My.Computer.FileSystem.GetName(sabeloc))
-                        xnnooode5.SetAttribute("LPath", replavefslah1(sabeloc))
+                        xnnooode5.SetAttribute("LPath", replaceslashes(sabeloc))
                     End If
                 Else
                     curmessage = "ERROR(D3): Local file not found"

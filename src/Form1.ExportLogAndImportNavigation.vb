@@ -131,7 +131,7 @@ Partial Public Class Form1
         If exfilesdel Or exfoldersdel Then
             esearchpanel.Visible = False
             eexportpanel.Visible = False
-            getdomainss()
+            loaddomains()
         End If
     End Sub
 
@@ -142,7 +142,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub savefoldermeta(ByVal xpsetxml As XmlElement, ByVal saveppatg As String, ByVal passetname As String)
 
-        saveppatg = replavefslah1(saveppatg)
+        saveppatg = replaceslashes(saveppatg)
         Dim chdfcsvsave As String = exsaveloc + "\" + passetname + "_FolderCP.csv"
         If Not My.Computer.FileSystem.FileExists(chdfcsvsave) Then
             Dim wchdf As StreamWriter
@@ -189,7 +189,7 @@ Partial Public Class Form1
     End Sub
     Private Sub savefilemetadata(ByVal xpsetxml As XmlElement, ByVal saveppatg As String, ByVal passetname As String, ByVal iirrppath As String, ByVal irfileid As String)
 
-        saveppatg = replavefslah1(saveppatg)
+        saveppatg = replaceslashes(saveppatg)
         Dim chdfcsvsave As String = exsaveloc + "\" + passetname + "_FileCP.csv"
 
         If Not My.Computer.FileSystem.FileExists(chdfcsvsave) Then
@@ -232,8 +232,8 @@ Partial Public Class Form1
 
 
     End Sub
-    Private Sub savefilecommm(ByVal saveppatg As String, ByVal iirrppath As String, ByVal xxnode33 As XmlElement)
-        saveppatg = replavefslah1(saveppatg)
+    Private Sub savefilecomments(ByVal saveppatg As String, ByVal iirrppath As String, ByVal xxnode33 As XmlElement)
+        saveppatg = replaceslashes(saveppatg)
         Dim ninfos As String = My.Computer.FileSystem.GetName(saveppatg)
         Dim comsvesloc As String = exsaveloc + "\file_comments.csv"
 
@@ -298,7 +298,7 @@ Partial Public Class Form1
     ''' Items are deleted by moving them under a folder in a dedicated domain and then deleting that
     ''' whole domain. Only the CreateFolder result decides whether anything moves.
     ''' </summary>
-    Private Sub delllfilesssfolderss(ByVal foldernnn99 As String)
+    Private Sub deletefilesandfolders(ByVal foldernnn99 As String)
         Try
             Dim dllflds As New pririvik.Srv
 
@@ -308,11 +308,11 @@ Partial Public Class Form1
 
             createdllf = dllflds.CreateFolder(irauth, dllfldr)
             If createdllf.GetAttribute("success") = "true" Then
-                Dim itscx As Integer = xxexportfiless.GetElementsByTagName("folder").Count
+                Dim itscx As Integer = exportmanifest.GetElementsByTagName("folder").Count
                 If itscx > 0 And exfoldersdel Then
                     Dim wffds As New StreamWriter(exsaveloc + "\FoldersDeleted.txt", False)
                     Try
-                        For Each fl As XmlElement In xxexportfiless.GetElementsByTagName("folder")
+                        For Each fl As XmlElement In exportmanifest.GetElementsByTagName("folder")
                             Dim shpatyy As String = fl.GetAttribute("DomainName") + fl.GetAttribute("Path")
                             ' Folder paths are DomainName plus Path, with a trailing backslash
                             ' dropped.
@@ -327,11 +327,11 @@ Partial Public Class Form1
                     End Try
                 End If
 
-                Dim itscf As Integer = xxexportfiless.GetElementsByTagName("document").Count
+                Dim itscf As Integer = exportmanifest.GetElementsByTagName("document").Count
                 If itscf > 0 And exfilesdel Then
                     Dim wffds As New StreamWriter(exsaveloc + "\FilesDeleted.txt", False)
                     Try
-                        For Each fl As XmlElement In xxexportfiless.GetElementsByTagName("document")
+                        For Each fl As XmlElement In exportmanifest.GetElementsByTagName("document")
 
                             Dim shpatyy As String = fl.GetAttribute("Path")
                             Dim nmeeeav As String = fl.GetAttribute("Name")
@@ -413,7 +413,7 @@ Partial Public Class Form1
 
         Dim slctnode As TreeNode = iirnav.SelectedNode
         If slctnode Is Nothing Then
-            iigetdomainss()
+            iiloaddomains()
         Else
             slctnode.Nodes.Clear()
             ' Node tags have the form "path%page" or "path%END". A path containing "%" would split
@@ -423,7 +423,7 @@ Partial Public Class Form1
             irnavdoaa()
         End If
     End Sub
-    Private Sub iigetdomainss()
+    Private Sub iiloaddomains()
 
         iirnav.Nodes.Clear()
         Dim getdos As New pririvik.Srv

@@ -10,12 +10,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub exportwork_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles exportwork.DoWork
         erroroverallcheck = False
-        foldlistasall = New ListBox
+        foldershandled = New ListBox
         folderlistexport = New List(Of String)
         psetlist = New ListBox
         Dim xmlItem As TreeNode = exwhat.Nodes.Item(0)
-        xxexportfiless = New XmlDocument
-        xxexportfiless.LoadXml("<DATA/>")
+        exportmanifest = New XmlDocument
+        exportmanifest.LoadXml("<DATA/>")
         curmessage = "OK"
         ' The Text of the first node selects the mode: "0" for a folder tree, "1" for selected
         ' items, "TXT" for a list file, and anything else for a search. An empty tree throws here.
@@ -154,12 +154,12 @@ Partial Public Class Form1
                 curmessage = "Deleting Folder(s) and/or File(s)"
                 exportwork.ReportProgress(plfoldercount)
                 Threading.Thread.Sleep(1000)
-                delllfilesssfolderss(foldernamedeleete)
+                deletefilesandfolders(foldernamedeleete)
             End If
         End If
         ' The manifest is written only here, so an exception earlier in DoWork leaves no manifest
         ' on disk.
-        xxexportfiless.Save(exsaveloc & "\" & "infoExportData.xml")
+        exportmanifest.Save(exsaveloc & "\" & "infoExportData.xml")
     End Sub
 
     ''' <summary>
@@ -186,7 +186,7 @@ Partial Public Class Form1
                     createlocalfolders(fullpath)
                 Else
                     currentsavefolder = exsaveloc & "\" & "Files" & "\"
-                    currentsavefolder = removedoublepaces1(currentsavefolder)
+                    currentsavefolder = removedoublespaces(currentsavefolder)
                     Try
                         My.Computer.FileSystem.CreateDirectory(currentsavefolder)
                     Catch ex As Exception
@@ -200,11 +200,11 @@ Partial Public Class Form1
                 End If
             End If
             ' Collapses space runs in the folder path the same way as in the file name.
-            currentsavefolder = removedoublepaces1(currentsavefolder)
-            ' foldlistasall records folders already handled, so a folder's metadata goes into the
+            currentsavefolder = removedoublespaces(currentsavefolder)
+            ' foldershandled records folders already handled, so a folder's metadata goes into the
             ' manifest once however many of its documents are exported.
-            If foldlistasall.Items.Contains(fullpath) = False Then
-                foldlistasall.Items.Add(fullpath)
+            If foldershandled.Items.Contains(fullpath) = False Then
+                foldershandled.Items.Add(fullpath)
                 If exfolderscp = True Then
                     Dim foldermeta As XmlElement = ir.GetFolder(irauth, fullpath, False, True, False, False)
                     Dim foldermeta1 As XmlElement = foldermeta.FirstChild
@@ -218,14 +218,14 @@ Partial Public Class Form1
                     ' throws.
                     Dim newfolofpath As String = newfolfpath.Remove(0, domainname(1).Length + 1)
                     Dim newfoldesc As String = foldermeta1.GetAttribute("Description")
-                    Dim newfldXmlE As XmlElement = xxexportfiless.CreateElement("folder")
+                    Dim newfldXmlE As XmlElement = exportmanifest.CreateElement("folder")
                     newfldXmlE.SetAttribute("Name", newfolfname)
                     newfldXmlE.SetAttribute("DomainName", domainname(1))
-                    newfldXmlE.SetAttribute("Path", replavefslah1(newfolofpath))
+                    newfldXmlE.SetAttribute("Path", replaceslashes(newfolofpath))
                     newfldXmlE.SetAttribute("Description", newfoldesc)
                     newfldXmlE.SetAttribute("FolderID", foldermeta1.GetAttribute("FolderID"))
                     newfldXmlE.InnerXml = foldermeta1.GetElementsByTagName("Propertysets").Item(0).OuterXml
-                    xxexportfiless.DocumentElement.AppendChild(newfldXmlE)
+                    exportmanifest.DocumentElement.AppendChild(newfldXmlE)
                     'Load Custom Properties()
                     For Each pset As XmlElement In foldermeta1.GetElementsByTagName("propertyset")
                         Dim psetname As String = pset.GetAttribute("Name")
@@ -265,9 +265,9 @@ Partial Public Class Form1
                 ''To Export
                 Dim domainname As String() = downloadfilepath.Split("\")
                 Dim newdocpath As String = fullpath.Remove(0, domainname(1).Length + 1)
-                Dim xmlele As XmlElement = xxexportfiless.CreateElement("document")
+                Dim xmlele As XmlElement = exportmanifest.CreateElement("document")
                 xmlele.SetAttribute("Name", xmldocname)
-                xmlele.SetAttribute("Path", replavefslah1(newdocpath & "\" & xmldocname))
+                xmlele.SetAttribute("Path", replaceslashes(newdocpath & "\" & xmldocname))
                 xmlele.SetAttribute("DomainName", domainname(1))
                 xmlele.SetAttribute("Description", document.GetAttribute("Description"))
                 xmlele.SetAttribute("FileID", document.GetAttribute("DocumentID"))
@@ -275,13 +275,13 @@ Partial Public Class Form1
                     fullpath = fullpath & "\"
                 End If
                 fullpath = fullpath & downloadfilepath1
-                ' The element is appended before the download so that downloadfiless1 receives a
+                ' The element is appended before the download so that downloadfile receives a
                 ' node already in the manifest.
                 If exfilescp = True Then
 
                     xmlele.InnerXml = document.GetElementsByTagName("Propertysets").Item(0).OuterXml
-                    xxexportfiless.DocumentElement.AppendChild(xmlele)
-                    downloadfiless1(downloadfilepath, currentsavefolder & filedownload, downloadfilepath1, xmlele, filesizedd)
+                    exportmanifest.DocumentElement.AppendChild(xmlele)
+                    downloadfile(downloadfilepath, currentsavefolder & filedownload, downloadfilepath1, xmlele, filesizedd)
                     For Each pset As XmlElement In document.GetElementsByTagName("propertyset")
                         ' The SYSTBL_EMAIL property set is never written as file metadata or
                         ' collected for definition export.
@@ -297,13 +297,13 @@ Partial Public Class Form1
 
                     Next
                     If exfilescc = True Then
-                        savefilecommm(currentsavefolder & filedownload, fullpath, xmlele)
+                        savefilecomments(currentsavefolder & filedownload, fullpath, xmlele)
                     End If
                 Else
-                    xxexportfiless.DocumentElement.AppendChild(xmlele)
-                    downloadfiless1(fullpath, currentsavefolder & filedownload, downloadfilepath1, xmlele, filesizedd)
+                    exportmanifest.DocumentElement.AppendChild(xmlele)
+                    downloadfile(fullpath, currentsavefolder & filedownload, downloadfilepath1, xmlele, filesizedd)
                     If exfilescc = True Then
-                        savefilecommm(currentsavefolder & filedownload, fullpath, xmlele)
+                        savefilecomments(currentsavefolder & filedownload, fullpath, xmlele)
                     End If
                 End If
             End If
@@ -321,7 +321,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' 27 halving passes collapse any run of spaces up to 2^27 long into one space.
     ''' </summary>
-    Private Function removedoublepaces1(ByVal txt1 As String) As String
+    Private Function removedoublespaces(ByVal txt1 As String) As String
         txt1 = txt1.Replace("  ", " ")
         txt1 = txt1.Replace("  ", " ")
         txt1 = txt1.Replace("  ", " ")
@@ -354,7 +354,7 @@ Partial Public Class Form1
 
     Private Sub exportfilesfromfolderlist()
         For Each currentfold As String In folderlistexport
-            getfilestoexport1(currentfold)
+            exportfolderfiles(currentfold)
         Next
     End Sub
 

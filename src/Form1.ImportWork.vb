@@ -180,7 +180,7 @@ Partial Public Class Form1
                     If imfoldersdesc = True And xpoddess <> "" Then
                         cupload1 = "OK"
                         Dim xppp3 As String = imcurrentitemimport
-                        adddfolderanddocsdesc(imcurrentitemimport, xpname, xpoddess, "FF")
+                        addfolderanddocsdesc(imcurrentitemimport, xpname, xpoddess, "FF")
                         If cupload1 = "OK" Then
                             immessaged = "Description Added"
                             iiimportwork.ReportProgress(imuploadcount)
@@ -320,7 +320,7 @@ Partial Public Class Form1
                     ' cupload1 is the single status channel for the helpers. It holds "OK",
                     ' "CREATED", "OK%n" or an error text, and callers set it to "OK" before each
                     ' call they check.
-                    upfilea(imcurrentitemimport, xlocalFile, versionsuploaded)
+                    uploadfile(imcurrentitemimport, xlocalFile, versionsuploaded)
                     If cupload1 = "OK" Then
                         immessaged = "Uploaded to: " & imcurrentitemimport
                         iiimportwork.ReportProgress(imuploadcount)
@@ -340,7 +340,7 @@ Partial Public Class Form1
                     'add desc file
                     If imfilesdesc = True And xfoddess <> "" Then
                         cupload1 = "OK"
-                        adddfolderanddocsdesc(imcurrentitemimport, xpname, xfoddess, "AA")
+                        addfolderanddocsdesc(imcurrentitemimport, xpname, xfoddess, "AA")
                         If cupload1 = "OK" Then
                             immessaged = "Description Added"
                             iiimportwork.ReportProgress(imuploadcount)
@@ -385,7 +385,7 @@ Partial Public Class Form1
                         If xnoced3 IsNot Nothing Then
                             Dim coccc As Integer = xnoced3.GetElementsByTagName("Comment").Count
                             If coccc > 0 Then
-                                addfilescommentss(xnoced3)
+                                addfilescomments(xnoced3)
                                 If cupload1 = "OK" Then
                                     immessaged = "Comment(s) Added"
                                     iiimportwork.ReportProgress(imuploadcount)
@@ -414,7 +414,7 @@ Partial Public Class Form1
     Private Sub uploadversions(irpath1 As String, irfileid As String, versiondir As String)
         For Each ffff In My.Computer.FileSystem.GetFiles(versiondir, FileIO.SearchOption.SearchAllSubDirectories, {"*"})
             'upload file
-            upfilea(irpath1, ffff, True)
+            uploadfile(irpath1, ffff, True)
             If cupload1 = "OK" Then
             Else
                 immessaged = cupload1 & " - VERSION Upload: " & ffff
@@ -471,7 +471,7 @@ Partial Public Class Form1
     ''' "FF" updates folder properties, and any other type updates document properties. A failure
     ''' sets cupload1 to the server's error attribute.
     ''' </summary>
-    Private Sub adddfolderanddocsdesc(irpppaa As String, ffiiname As String, dddess As String, ttyppe As String)
+    Private Sub addfolderanddocsdesc(irpppaa As String, ffiiname As String, dddess As String, ttyppe As String)
         Dim auth11 As New pririvik.Srv
         auth11.Url = ircurrenturl
         Dim xnodea3 As XmlElement
@@ -618,7 +618,7 @@ Partial Public Class Form1
     ''' Comments go to the document at imcurrentitemimport, so that field must already hold the
     ''' document's server path. Adding stops at the first failed comment.
     ''' </summary>
-    Private Sub addfilescommentss(xnode88 As XmlElement)
+    Private Sub addfilescomments(xnode88 As XmlElement)
         Dim auth11 As New pririvik.Srv
         auth11.Url = ircurrenturl
         Dim xxx3 As String

@@ -268,11 +268,11 @@ Partial Public Class Form1
                 eurls.Text = ircurrenturl
                 esearchpanel.Visible = False
                 eexportpanel.Visible = False
-                getdomainss()
+                loaddomains()
             Else
                 iurls.Text = ircurrenturl
                 iimportoptions.Visible = False
-                iigetdomainss()
+                iiloaddomains()
             End If
 
 
@@ -292,12 +292,12 @@ Partial Public Class Form1
             currentnode.Tag = currenttag.Split("%")(0) & "%1"
             exnavtree3()
         Else
-            getdomainss()
+            loaddomains()
         End If
     End Sub
 
 
-    Private Sub getdomainss()
+    Private Sub loaddomains()
 
         emaintree.Nodes.Clear()
         Dim server As New pririvik.Srv

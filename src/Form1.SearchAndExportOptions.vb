@@ -53,7 +53,7 @@ Partial Public Class Form1
         respanel.Visible = False
         sdatefrom.Visible = True
         ' Index 0 is a between range needing both dates; index 4 means no date criterion, which
-        ' doseearch also skips.
+        ' runsearch also skips.
         If sdatecrit.SelectedIndex = 0 Then
             sdatel.Visible = True
             sdateto.Visible = True
@@ -157,7 +157,7 @@ Partial Public Class Form1
             If scfound Then
                 searchcp = cxml
             Else
-                ' "NO" is the marker doseearch checks to leave out the property set item.
+                ' "NO" is the marker runsearch checks to leave out the property set item.
                 searchcp = "NO"
             End If
             'fire a background worker
@@ -168,13 +168,13 @@ Partial Public Class Form1
         ' newsearch tells the worker which button started it: dosearch runs a fresh search,
         ' resloadnext fetches one more page into the same result tree.
         If newsearch Then
-            doseearch()
+            runsearch()
         Else
             'nextPage
             nextPage()
         End If
     End Sub
-    Private Sub doseearch()
+    Private Sub runsearch()
         Dim srv As pririvik.Srv
         Try
             Dim sxml As New XmlDocument

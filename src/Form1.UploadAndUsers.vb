@@ -4,7 +4,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "From pririvik"
-    Private Sub upfilea(ByVal irpath As String, ByVal localpath As String, ByVal isversion As Boolean)
+    Private Sub uploadfile(ByVal irpath As String, ByVal localpath As String, ByVal isversion As Boolean)
         ' Each pass turns a run of n spaces into about n/2, so three passes reduce a run of up to
         ' 8 spaces to one (8 to 4 to 2 to 1); longer runs keep some doubles.
         irpath = irpath.Replace("  ", " ")
@@ -75,7 +75,7 @@ Partial Public Class Form1
                                             ' True; the next read returns nothing and the loop
                                             ' ends.
                                             Dim lastchunk1 As Boolean = (bytebuffer.Length < chunksize) Or filesize = bytesread
-                                            If Not uplchunk(ir_obj, uplhandler, bytebuffer, resendchunk, errmessage, lastchunk1, buffercrc, ServerReturnedCRC) Then
+                                            If Not uploadchunk(ir_obj, uplhandler, bytebuffer, resendchunk, errmessage, lastchunk1, buffercrc, ServerReturnedCRC) Then
                                                 If resendchunk Then
                                                     Dim SelectedDialogItem As Integer = MsgBox(errmessage, MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.YesNo, "error")
                                                     If SelectedDialogItem = MsgBoxResult.Retry Then Continue While
@@ -151,7 +151,7 @@ Partial Public Class Form1
         End Try
         If isversion Then ir_Srv.UnLock(irauth, irpath, True)
     End Sub
-    Public Function uplchunk(ByRef ir_obj As pririvik.Srv, ByVal uplhandler As String, ByRef buffer() As Byte, ByRef tryagain As Boolean, ByRef errmessage As String, ByVal lastchunk As Boolean, ByRef intcrc As Integer,
+    Public Function uploadchunk(ByRef ir_obj As pririvik.Srv, ByVal uplhandler As String, ByRef buffer() As Byte, ByRef tryagain As Boolean, ByRef errmessage As String, ByVal lastchunk As Boolean, ByRef intcrc As Integer,
                              ByRef ReturnedFileCRC As Integer) As Boolean
         Dim Result As System.Xml.XmlElement = Nothing
         Try
@@ -259,7 +259,7 @@ Partial Public Class Form1
             snode.Tag = itags.Split("%")(0) + "%1"
             irnavdoaa()
         Else
-            iigetdomainss()
+            iiloaddomains()
         End If
     End Sub
 #End Region

@@ -88,12 +88,12 @@ Partial Public Class Form1
     Dim psetlist As ListBox 'LIST OF PREF SETS
     'CURRENT ITEM TO BE EXPORTED
     Dim curitemexport As String 'CURRENT ITEM NAME 
-    Dim xxexportfiless As XmlDocument 'EXPORT XML FILE
+    Dim exportmanifest As XmlDocument 'EXPORT XML FILE
     ''' <summary>
     ''' ListBox.Items holds Object, so each entry needs a cast back to String when read under Option
     ''' Strict On.
     ''' </summary>
-    Dim foldlistasall As ListBox 'COMPLETE LIST OF FOLDER USED IN SEARCHING FOR X NODE*
+    Dim foldershandled As ListBox 'COMPLETE LIST OF FOLDER USED IN SEARCHING FOR X NODE*
 
     ''VARIOUS OPTION INITAITORS FOR STUPID GUI
     Dim foldernamedeleete As String 'FOLDER ALREADY DELETED
