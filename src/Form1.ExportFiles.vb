@@ -211,7 +211,7 @@ Partial Public Class Form1
                     End If
                     ' A Size above Integer.MaxValue (2,147,483,647) is passed on as
                     ' Integer.MaxValue.
-                    Dim xsize As Integer = CInt(Math.Min(CLng(h.GetAttribute("Size")), CLng(Integer.MaxValue)))
+                    Dim xsize As Integer = CInt(Math.Min(CLng(h.GetAttribute("Size")), Integer.MaxValue))
                     Dim x1 As String = tpath.Split("\")(1)
                     Dim fpath1 As String = tpath.Remove(0, x1.Length + 1)
                     Dim xy = exportmanifest.CreateElement("document")
@@ -418,7 +418,7 @@ Partial Public Class Form1
                             ' A path that is only the domain, e.g. "\Dom", leaves xpath empty, so
                             ' the full path is used.
                             If xpath = "" Then xpath = pririvikpath
-                            Dim xsize As Integer = CInt(Math.Min(CLng(ffmsc1.GetAttribute("Size")), CLng(Integer.MaxValue)))
+                            Dim xsize As Integer = CInt(Math.Min(CLng(ffmsc1.GetAttribute("Size")), Integer.MaxValue))
 
                             Dim xy = exportmanifest.CreateElement("document")
                             xy.SetAttribute("Name", fname1)

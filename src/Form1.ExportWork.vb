@@ -261,7 +261,7 @@ Partial Public Class Form1
                 curitemexport = downloadfilepath1
                 ' A Size above Integer.MaxValue (2,147,483,647) is passed on as
                 ' Integer.MaxValue.
-                Dim filesizedd As Integer = CInt(Math.Min(CLng(document.GetAttribute("Size")), CLng(Integer.MaxValue)))
+                Dim filesizedd As Integer = CInt(Math.Min(CLng(document.GetAttribute("Size")), Integer.MaxValue))
                 ''To Export
                 Dim domainname As String() = downloadfilepath.Split("\")
                 Dim newdocpath As String = fullpath.Remove(0, domainname(1).Length + 1)
