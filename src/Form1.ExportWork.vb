@@ -154,7 +154,7 @@ Partial Public Class Form1
                 curmessage = "Deleting Folder(s) and/or File(s)"
                 exportwork.ReportProgress(plfoldercount)
                 Threading.Thread.Sleep(1000)
-                deletefilesandfolders(foldernamedeleete)
+                deletefilesandfolders(exporttimestamp)
             End If
         End If
         ' The manifest is written only here, so an exception earlier in DoWork leaves no manifest

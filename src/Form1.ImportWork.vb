@@ -133,21 +133,21 @@ Partial Public Class Form1
                 Threading.Thread.Sleep(100)
                 '*** CREATE LIBRARY --------------------------------------------------------
                 If imwhereto = "?" Then
-                    cupload1 = "OK"
+                    uploadstatus = "OK"
                     ' With DomainName "Legal" and Path "\Cases\A", the target becomes
                     ' "\Legal\Cases\A".
                     Dim xlibraryname As String = xxmlelement.GetAttribute("DomainName")
                     checkcreatedomain(xlibraryname)
-                    If cupload1 = "OK" Then
+                    If uploadstatus = "OK" Then
                         imcurrentitemimport = "\" & xlibraryname & imcurrentitemimport
                     Else
-                        If cupload1 = "CREATED" Then
+                        If uploadstatus = "CREATED" Then
                             imcurrentitemimport = "\" & xlibraryname & imcurrentitemimport
                             immessaged = "++ Created Library: " & xlibraryname
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                         Else
-                            immessaged = cupload1
+                            immessaged = uploadstatus
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                             logg = False
@@ -158,17 +158,17 @@ Partial Public Class Form1
                 End If
                 '*** CREATE folderpath --------------------------------------------------------
                 If logg = True Then
-                    cupload1 = "OK"
+                    uploadstatus = "OK"
                     Dim xfolderpath As String = imcurrentitemimport
                     checkcreatefolderpath1(xfolderpath)
-                    If cupload1 = "OK" Then
+                    If uploadstatus = "OK" Then
                     Else
-                        If cupload1 = "CREATED" Then
+                        If uploadstatus = "CREATED" Then
                             immessaged = "Folder Created: " & xfolderpath
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                         Else
-                            immessaged = cupload1
+                            immessaged = uploadstatus
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                             logg = False
@@ -178,34 +178,34 @@ Partial Public Class Form1
                 '*** add description folder and docs --------------------------------------------------------
                 If logg = True Then
                     If imfoldersdesc = True And xpoddess <> "" Then
-                        cupload1 = "OK"
+                        uploadstatus = "OK"
                         Dim xppp3 As String = imcurrentitemimport
                         addfolderanddocsdesc(imcurrentitemimport, xpname, xpoddess, "FF")
-                        If cupload1 = "OK" Then
+                        If uploadstatus = "OK" Then
                             immessaged = "Description Added"
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                         Else
-                            immessaged = cupload1
+                            immessaged = uploadstatus
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                         End If
                     End If
                     'cp
                     If imfolderscp = True Then
-                        cupload1 = "OK"
+                        uploadstatus = "OK"
                         ' When folder property rows are requested, each folder element is expected
                         ' to carry a Propertysets child.
                         xnode88 = xxmlelement.GetElementsByTagName("Propertysets")(0)
                         cpcount = xnode88.GetElementsByTagName("propertyset").Count
                         If cpcount > 0 Then
                             addcprows(xnode88)
-                            If cupload1 = "OK" Then
+                            If uploadstatus = "OK" Then
                                 immessaged = "Custom Property Row(s) Added"
                                 iiimportwork.ReportProgress(imuploadcount)
                                 Threading.Thread.Sleep(100)
                             Else
-                                immessaged = cupload1
+                                immessaged = uploadstatus
                                 iiimportwork.ReportProgress(imuploadcount)
                                 Threading.Thread.Sleep(100)
                             End If
@@ -245,16 +245,16 @@ Partial Public Class Form1
                 If imwhereto = "?" Then
                     Dim xlibraryname As String = xxmlelement.GetAttribute("DomainName")
                     checkcreatedomain(xlibraryname)
-                    If cupload1 = "OK" Then
+                    If uploadstatus = "OK" Then
                         imcurrentitemimport = "\" & xlibraryname & imcurrentitemimport
                     Else
-                        If cupload1 = "CREATED" Then
+                        If uploadstatus = "CREATED" Then
                             imcurrentitemimport = "\" & xlibraryname & imcurrentitemimport
                             immessaged = "++ Created Library: " & xlibraryname
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                         Else
-                            immessaged = cupload1
+                            immessaged = uploadstatus
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                             logg = False
@@ -275,16 +275,16 @@ Partial Public Class Form1
                 End If
                 '*** CREATE folderpath --------------------------------------------------------
                 If logg = True Then
-                    cupload1 = "OK"
+                    uploadstatus = "OK"
                     ' The file name is stripped to get its folder, e.g. "\Legal\Cases\a.pdf" gives
                     ' "\Legal\Cases\".
                     Dim xfolderpath As String = imcurrentitemimport.Replace(xpname, "")
                     checkcreatefolderpath1(xfolderpath)
-                    If cupload1 = "OK" Then
+                    If uploadstatus = "OK" Then
                     Else
-                        If cupload1 = "CREATED" Then
+                        If uploadstatus = "CREATED" Then
                         Else
-                            immessaged = cupload1
+                            immessaged = uploadstatus
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                             logg = False
@@ -293,7 +293,7 @@ Partial Public Class Form1
                 End If
                 '*** upload file --------------------------------------------------------
                 If logg = True Then
-                    cupload1 = "OK"
+                    uploadstatus = "OK"
                     Dim versionsuploaded As Boolean = False
                     ' Versions are uploaded before the current file, so the file from LPath is
                     ' always the last one sent to that path.
@@ -317,16 +317,16 @@ Partial Public Class Form1
                             End If
                         End If
                     End If
-                    ' cupload1 is the single status channel for the helpers. It holds "OK",
+                    ' uploadstatus is the single status channel for the helpers. It holds "OK",
                     ' "CREATED", "OK%n" or an error text, and callers set it to "OK" before each
                     ' call they check.
                     uploadfile(imcurrentitemimport, xlocalFile, versionsuploaded)
-                    If cupload1 = "OK" Then
+                    If uploadstatus = "OK" Then
                         immessaged = "Uploaded to: " & imcurrentitemimport
                         iiimportwork.ReportProgress(imuploadcount)
                         Threading.Thread.Sleep(100)
                     Else
-                        immessaged = cupload1
+                        immessaged = uploadstatus
                         iiimportwork.ReportProgress(imuploadcount)
                         Threading.Thread.Sleep(100)
                         logg = False
@@ -339,14 +339,14 @@ Partial Public Class Form1
                 If logg = True Then
                     'add desc file
                     If imfilesdesc = True And xfoddess <> "" Then
-                        cupload1 = "OK"
+                        uploadstatus = "OK"
                         addfolderanddocsdesc(imcurrentitemimport, xpname, xfoddess, "AA")
-                        If cupload1 = "OK" Then
+                        If uploadstatus = "OK" Then
                             immessaged = "Description Added"
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                         Else
-                            immessaged = cupload1
+                            immessaged = uploadstatus
                             iiimportwork.ReportProgress(imuploadcount)
                             Threading.Thread.Sleep(100)
                             logg = False
@@ -354,21 +354,21 @@ Partial Public Class Form1
                     End If
                     'add cp file
                     If imfilescp = True Then
-                        cupload1 = "OK"
+                        uploadstatus = "OK"
                         Dim xnode3 As XmlElement = xxmlelement.GetElementsByTagName("Propertysets")(0)
                         Dim cpcount3 As Integer = xnode3.GetElementsByTagName("propertyset").Count
                         If cpcount3 > 0 Then
                             addcprows(xnode3)
-                            If cupload1 = "OK" Then
+                            If uploadstatus = "OK" Then
                             Else
                                 ' On success addcprows reports "OK%" plus the number of rows
                                 ' added, e.g. "OK%3" logs "3 Custom Property Row(s) Added".
-                                If cupload1.Contains("OK%") Then
-                                    immessaged = cupload1.Split("%")(1) & " Custom Property Row(s) Added"
+                                If uploadstatus.Contains("OK%") Then
+                                    immessaged = uploadstatus.Split("%")(1) & " Custom Property Row(s) Added"
                                     iiimportwork.ReportProgress(imuploadcount)
                                     Threading.Thread.Sleep(100)
                                 Else
-                                    immessaged = cupload1
+                                    immessaged = uploadstatus
                                     iiimportwork.ReportProgress(imuploadcount)
                                     Threading.Thread.Sleep(100)
                                 End If
@@ -378,7 +378,7 @@ Partial Public Class Form1
 
                     'add comments file
                     If imfilescc = True Then
-                        cupload1 = "OK"
+                        uploadstatus = "OK"
                         ' Comments are optional per document. Without a Comments child the element
                         ' is Nothing and the step is skipped.
                         Dim xnoced3 As XmlElement = xxmlelement.GetElementsByTagName("Comments")(0)
@@ -386,12 +386,12 @@ Partial Public Class Form1
                             Dim coccc As Integer = xnoced3.GetElementsByTagName("Comment").Count
                             If coccc > 0 Then
                                 addfilescomments(xnoced3)
-                                If cupload1 = "OK" Then
+                                If uploadstatus = "OK" Then
                                     immessaged = "Comment(s) Added"
                                     iiimportwork.ReportProgress(imuploadcount)
                                     Threading.Thread.Sleep(100)
                                 Else
-                                    immessaged = cupload1
+                                    immessaged = uploadstatus
                                     iiimportwork.ReportProgress(imuploadcount)
                                     Threading.Thread.Sleep(100)
                                 End If
@@ -415,9 +415,9 @@ Partial Public Class Form1
         For Each ffff In My.Computer.FileSystem.GetFiles(versiondir, FileIO.SearchOption.SearchAllSubDirectories, {"*"})
             'upload file
             uploadfile(irpath1, ffff, True)
-            If cupload1 = "OK" Then
+            If uploadstatus = "OK" Then
             Else
-                immessaged = cupload1 & " - VERSION Upload: " & ffff
+                immessaged = uploadstatus & " - VERSION Upload: " & ffff
                 iiimportwork.ReportProgress(imuploadcount)
                 Threading.Thread.Sleep(100)
             End If
@@ -434,17 +434,17 @@ Partial Public Class Form1
             auth11.Url = ircurrenturl
             Dim xnodea3 As XmlElement = auth11.DomainExists(irauth, fpatha)
             If xnodea3.GetAttribute("success") = "true" Then
-                cupload1 = "OK"
+                uploadstatus = "OK"
             Else
                 Dim xnodea4 As XmlElement = auth11.CreateDomain(irauth, fpatha, False, False, "")
                 If xnodea4.GetAttribute("success") = "true" Then
-                    cupload1 = "CREATED"
+                    uploadstatus = "CREATED"
                 End If
             End If
             auth11 = Nothing
             xnodea3 = Nothing
         Else
-            cupload1 = "OK"
+            uploadstatus = "OK"
         End If
     End Sub
     ''' <summary>
@@ -456,11 +456,11 @@ Partial Public Class Form1
         auth11.Url = ircurrenturl
         Dim xnodea3 As XmlElement = auth11.FolderExists(irauth, fpatha)
         If xnodea3.GetAttribute("success") = "true" Then
-            cupload1 = "OK"
+            uploadstatus = "OK"
         Else
             Dim xnodea4 As XmlElement = auth11.CreateFolder(irauth, fpatha)
             If xnodea4.GetAttribute("success") = "true" Then
-                cupload1 = "CREATED"
+                uploadstatus = "CREATED"
             End If
         End If
         auth11 = Nothing
@@ -469,7 +469,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' "FF" updates folder properties, and any other type updates document properties. A failure
-    ''' sets cupload1 to the server's error attribute.
+    ''' sets uploadstatus to the server's error attribute.
     ''' </summary>
     Private Sub addfolderanddocsdesc(irpppaa As String, ffiiname As String, dddess As String, ttyppe As String)
         Dim auth11 As New pririvik.Srv
@@ -487,7 +487,7 @@ Partial Public Class Form1
         End If
         If xnodea3.GetAttribute("success") = "true" Then
         Else
-            cupload1 = "ERROR(Adding Description): " & xnodea3.GetAttribute("error")
+            uploadstatus = "ERROR(Adding Description): " & xnodea3.GetAttribute("error")
         End If
         auth11 = Nothing
         xnodea3 = Nothing
@@ -603,9 +603,9 @@ Partial Public Class Form1
                         Dim xnode66 As XmlElement = auth11.AddPropertySetRow(irauth, imcurrentitemimport, pspre)
                         If xnode66.GetAttribute("success") = "true" Then
                             cpcount88 = cpcount88 + 1
-                            cupload1 = "OK%" & cpcount88.ToString
+                            uploadstatus = "OK%" & cpcount88.ToString
                         Else
-                            cupload1 = "ERROR(Adding PSET): " & xnode66.GetAttribute("error")
+                            uploadstatus = "ERROR(Adding PSET): " & xnode66.GetAttribute("error")
                             Exit Sub
                         End If
                     Next
@@ -626,9 +626,9 @@ Partial Public Class Form1
             xxx3 = xmlcomment.InnerText
             Dim xnode66 As XmlElement = auth11.AddDocumentComment(irauth, imcurrentitemimport, xxx3)
             If xnode66.GetAttribute("success") = "true" Then
-                cupload1 = "OK"
+                uploadstatus = "OK"
             Else
-                cupload1 = "ERROR(Adding Comment): " & xnode66.GetAttribute("error")
+                uploadstatus = "ERROR(Adding Comment): " & xnode66.GetAttribute("error")
                 Exit Sub
             End If
         Next

@@ -548,8 +548,8 @@ Partial Public Class Form1
                     If ss < 10 Then shs = "0" & ss.ToString
                     ' Time parts are zero padded but date parts are not, e.g. 5 March 2024 at
                     ' 09:07:02 gives "202435_090702"; the name changes only once per second.
-                    foldernamedeleete = DateTime.Today.Year.ToString & DateTime.Today.Month.ToString & DateTime.Today.Day.ToString & "_" & shh & shm & shs
-                    exsaveloc = exsaveloc & "\pririVik_Export_" & foldernamedeleete
+                    exporttimestamp = DateTime.Today.Year.ToString & DateTime.Today.Month.ToString & DateTime.Today.Day.ToString & "_" & shh & shm & shs
+                    exsaveloc = exsaveloc & "\pririVik_Export_" & exporttimestamp
                     My.Computer.FileSystem.CreateDirectory(exsaveloc & "\Files")
                     ' The export starts only once this folder exists.
                     If Not My.Computer.FileSystem.DirectoryExists(exsaveloc) Then

@@ -12,9 +12,9 @@ Partial Public Class Form1
         irpath = irpath.Replace("  ", " ")
         Dim ir_Srv As New pririvik.Srv
         ir_Srv.Url = ircurrenturl
-        ' cupload1 is the result read after the call: "OK", an "ERROR(...)" text or an exception
+        ' uploadstatus is the result read after the call: "OK", an "ERROR(...)" text or an exception
         ' message. "FF" stays only if no branch below sets it.
-        cupload1 = "FF" 'canc file folder exists in the same path
+        uploadstatus = "FF" 'canc file folder exists in the same path
         ' Lock is outside the Try, so if it throws, the UnLock at the end is not reached. Errors
         ' inside the Try are caught, so UnLock still runs after a failed upload.
         If isversion Then ir_Srv.Lock(irauth, irpath)
@@ -45,7 +45,7 @@ Partial Public Class Form1
                                 Dim readstream As BinaryReader = New BinaryReader(fs)
                                 Dim bytesread As Integer = 0
                                 ' Files of 2 GB or more do not fit an Integer, so CInt throws here
-                                ' and the catch below puts the exception message in cupload1.
+                                ' and the catch below puts the exception message in uploadstatus.
                                 Dim filesize As Integer = CInt(fs.Length)
                                 Dim localCRC As Long = 0
                                 Dim ServerReturnedCRC As Long = 0
@@ -81,7 +81,7 @@ Partial Public Class Form1
                                                     If SelectedDialogItem = MsgBoxResult.Retry Then Continue While
                                                     Exit Do
                                                 Else 'Message allready handled. Set last error to return message for a complete upload and than exit.
-                                                    cupload1 = errmessage : Exit Do
+                                                    uploadstatus = errmessage : Exit Do
                                                 End If
                                             Else
                                                 If lastchunk1 Then
@@ -89,8 +89,8 @@ Partial Public Class Form1
                                                     ' the last chunk, so the comparison with the local
                                                     ' file checksum happens only there.
                                                     If ServerReturnedCRC = localCRC Then
-                                                        cupload1 = "OK"
-                                                    Else : cupload1 = "ERROR(UC): Server returned checksum is different than local file checksum." : Exit Do
+                                                        uploadstatus = "OK"
+                                                    Else : uploadstatus = "ERROR(UC): Server returned checksum is different than local file checksum." : Exit Do
                                                     End If
                                                 End If
                                             End If
@@ -105,21 +105,21 @@ Partial Public Class Form1
                                 fs = Nothing
                                 ' The chunks held by the handler become the document at irpath
                                 ' only with this call.
-                                If cupload1 = "OK" Then
+                                If uploadstatus = "OK" Then
                                     Dim result2 As System.Xml.XmlElement = ir_Srv.UploadDocumentWithHandler(irauth, irpath, uplhandler)
                                     If result2.Attributes("success").Value.ToUpperInvariant = "TRUE" Then
-                                        cupload1 = "OK"
-                                    Else : cupload1 = "ERROR(UiR): " & result2.GetAttribute("error")
+                                        uploadstatus = "OK"
+                                    Else : uploadstatus = "ERROR(UiR): " & result2.GetAttribute("error")
                                     End If
                                 End If
-                            Else : cupload1 = "ERROR(UiR): " & result.GetAttribute("error")
+                            Else : uploadstatus = "ERROR(UiR): " & result.GetAttribute("error")
                             End If
                             result = Nothing
                         Else
-                            cupload1 = "ERROR(UL): Local file not found: " & localpath
+                            uploadstatus = "ERROR(UL): Local file not found: " & localpath
                         End If
                     Catch ex As Exception
-                        cupload1 = ex.Message
+                        uploadstatus = ex.Message
                     Finally
                         objcrc32 = Nothing
                         ir_obj = Nothing
@@ -137,16 +137,16 @@ Partial Public Class Form1
                     'uploads file in one step
                     Dim Result As System.Xml.XmlElement = ir_Srv.UploadDocument(irauth, irpath, arr_FileByte)
                     If Result.Attributes("success").Value.ToUpperInvariant = "TRUE" Then
-                        cupload1 = "OK"
-                    Else : cupload1 = "ERROR(UiR): " & Result.GetAttribute("error")
+                        uploadstatus = "OK"
+                    Else : uploadstatus = "ERROR(UiR): " & Result.GetAttribute("error")
                     End If
                     Result = Nothing
                 End If
             Else
-                cupload1 = "ERROR(UL): Local file not found: " & localpath
+                uploadstatus = "ERROR(UL): Local file not found: " & localpath
             End If
         Catch ex As Exception
-            cupload1 = ex.Message
+            uploadstatus = ex.Message
         Finally
         End Try
         If isversion Then ir_Srv.UnLock(irauth, irpath, True)
@@ -521,8 +521,8 @@ Partial Public Class Form1
         Dim ss As Integer = DateTime.Now.Second
         Dim ss1 As String = ss.ToString
         If ss < 10 Then ss1 = "0" + ss.ToString
-        foldernamedeleete = DateTime.Today.Year.ToString + DateTime.Today.Month.ToString + DateTime.Today.Day.ToString + "_" + hh1 + mm1 + ss1
-        exsaveloc = exsaveloc + "\pririVik_Export_" + foldernamedeleete
+        exporttimestamp = DateTime.Today.Year.ToString + DateTime.Today.Month.ToString + DateTime.Today.Day.ToString + "_" + hh1 + mm1 + ss1
+        exsaveloc = exsaveloc + "\pririVik_Export_" + exporttimestamp
         My.Computer.FileSystem.CreateDirectory(exsaveloc)
         If My.Computer.FileSystem.DirectoryExists(exsaveloc) = False Then
             MsgBox("Unable to create local folder: " + exsaveloc)

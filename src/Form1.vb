@@ -31,7 +31,7 @@ Partial Public Class Form1
     Dim itemcount As Integer 'TOTAL ITEM (FILES+FOLDERS) COUNT
 
     'ADMIN CLOUD VARIABLES
-    Dim cpli As TreeView 'CLOUD PROVIDER LIST
+    Dim cpli As TreeView 'CUSTOM PROPERTY LIST
 
     'CLOUD PROVIDER REMOTE ADDRESS
     Dim foldercp As String
@@ -45,8 +45,8 @@ Partial Public Class Form1
     Dim searchdate As String 'DATE CRITERIA TO SEARCH FOR
     Dim sdate1 As String 'SPECIFIC DATE 1
     Dim sdate2 As String 'SPECIFIC DATE 2
-    Dim searchcp As String 'CLOUD PROVIDER TO SEARCH FOR
-    Dim spsetname As String 'PREFERENCE SET NAME
+    Dim searchcp As String 'CUSTOM PROPERTY CRITERIA TO SEARCH FOR
+    Dim spsetname As String 'PROPERTY SET NAME
 
     Dim srestree As TreeView 'SEARCH RESULTS TREE
     ''' <summary>
@@ -66,14 +66,14 @@ Partial Public Class Form1
     Dim exfolderordocs As String 'WHAT WAS SELECTED FOLDER OR DOCUMENTS FOLDER (EXPORT ALL RESULTS)
     Dim exfolders1 As Boolean 'FOLDER INFO FOR EXPORT
     Dim createlocalpath As Boolean 'CREATE LOCAL PATH OPTION
-    Dim exfolderscp As Boolean 'EXPORT CLOUD PROVIDER INFO FOR FOLDERS
-    Dim exfoldersdel As Boolean 'EXPORT IF ITEM IS DELETED FOR FOLDERS
+    Dim exfolderscp As Boolean 'EXPORT CUSTOM PROPERTY INFO FOR FOLDERS
+    Dim exfoldersdel As Boolean 'DELETE FOLDERS AFTER EXPORT
 
     'FILE EXPORT OPTIONS
     Dim exfiles As Boolean 'FILE INFO FOR EXPORT
-    Dim exfilescp As Boolean 'CLOUD PROVIDER INFO FOR FILES
-    Dim exfilescc As Boolean 'CHECKED OUT BY INFO FOR FILE
-    Dim exfilesdel As Boolean 'EXPORT IF ITEM IS DELETED FOR FILES
+    Dim exfilescp As Boolean 'CUSTOM PROPERTY INFO FOR FILES
+    Dim exfilescc As Boolean 'COMMENTS FOR FILES
+    Dim exfilesdel As Boolean 'DELETE FILES AFTER EXPORT
     Dim exfilesversion As Boolean 'EXPORT FILE VERSIONS IN EXPORT
     Dim exsaveloc As String 'SAVE FILE LOCATION
 
@@ -85,7 +85,7 @@ Partial Public Class Form1
     Dim exlastpage As String 'LAST PAGE IN EXPORTS
 
 
-    Dim psetlist As ListBox 'LIST OF PREF SETS
+    Dim psetlist As ListBox 'LIST OF PROPERTY SETS
     'CURRENT ITEM TO BE EXPORTED
     Dim curitemexport As String 'CURRENT ITEM NAME 
     Dim exportmanifest As XmlDocument 'EXPORT XML FILE
@@ -96,7 +96,7 @@ Partial Public Class Form1
     Dim foldershandled As ListBox 'COMPLETE LIST OF FOLDER USED IN SEARCHING FOR X NODE*
 
     ''VARIOUS OPTION INITAITORS FOR STUPID GUI
-    Dim foldernamedeleete As String 'FOLDER ALREADY DELETED
+    Dim exporttimestamp As String 'DATE AND TIME OF THE EXPORT, IN ITS FOLDER NAMES
 
     'OVERALL ERROR CHECK VARIALE
     Dim erroroverallcheck As Boolean 'OVERALL ERROR CHECK
@@ -130,13 +130,13 @@ Partial Public Class Form1
 
     'IMPORT SELECTION PARAMETERS
     Dim imfolders As Boolean 'IMPORT FOLDERS
-    Dim imfolderscp As Boolean 'IMPORT FOLDERS CLOUD PROVIDER INFO
+    Dim imfolderscp As Boolean 'IMPORT FOLDERS CUSTOM PROPERTY INFO
     Dim imfoldersdesc As Boolean 'IMPORT FOLDERS DESCRIPTION
     Dim imfiles As Boolean 'IMPORT FILES
-    Dim imfilescp As Boolean 'IMPORT FILES CLOUD PROVIDER INFO
-    Dim imfilescc As Boolean 'IMPORT FILES CHECKED OUT INFO
+    Dim imfilescp As Boolean 'IMPORT FILES CUSTOM PROPERTY INFO
+    Dim imfilescc As Boolean 'IMPORT FILES COMMENTS
     Dim imfilesdesc As Boolean 'IMPORT FILES DESCRIPTION
-    Dim imcreatecp As Boolean 'IF CLOUD PROVIDER DOESN'T EXIST CREATE IT
+    Dim imcreatecp As Boolean 'IF CUSTOM PROPERTY SET DOESN'T EXIST CREATE IT
     Dim imwhereto As String 'WHERE TO IMPORT TO THE LOCAL OR SOURCE LOCATION
     Dim imversions As Boolean 'IMPORT VERSION OR LATEST VERSION
     Dim imversfolder As String 'VERSION FOLDER
@@ -144,7 +144,7 @@ Partial Public Class Form1
     ' HOLD NUMBER OF FILES
     Dim imuploadcount As Integer 'NUMBER OF FILES UPLOADED
     Dim imcurrentitemimport As String 'CURRENT ITEM IMPORTING
-    Dim cupload1 As String 'HOLD CURRENT UPLOAD OBJECT
+    Dim uploadstatus As String 'RESULT OF THE CURRENT UPLOAD OR IMPORT STEP
     Dim immessaged As String 'ERROR MESSAGING VARIABLE FOR IMPORT FILE
 
     ''' <summary>
