@@ -21,7 +21,7 @@ Partial Public Class Form1
         ' Property headers are requested only when folder or file metadata is being exported.
         If Not exfolderscp And Not exfilescp Then getheaders = False
         Dim xrouter As pririvik.Srv
-        Dim checknoeforlr As TreeNode = exwhat.Nodes.Item(0)
+        Dim firstnode As TreeNode = exwhat.Nodes.Item(0)
 
         Dim folderpath As String
         Try
@@ -29,14 +29,14 @@ Partial Public Class Form1
             xrouter.Url = ircurrenturl
             ' Text "1" on node 0 instead means: keep only result folders whose path matches some
             ' node's Tag (see the filter below).
-            If checknoeforlr.Text = "0" Then
-                folderpath = checknoeforlr.Tag
+            If firstnode.Text = "0" Then
+                folderpath = firstnode.Tag
                 curitemexport = folderpath
                 Dim xxeldrtre As XmlElement = Nothing
                 ' A Tag with a slash is treated as a folder path and read with GetFolder. A Tag
                 ' without one gets only local folders and its documents.
                 If folderpath.Contains("\") Or folderpath.Contains("/") Then
-                    xxeldrtre = xrouter.GetFolder(irauth, checknoeforlr.Tag, False, True, False, False)
+                    xxeldrtre = xrouter.GetFolder(irauth, firstnode.Tag, False, True, False, False)
                     If exfolderscp Then
                         Dim xxeldrt As XmlElement = xxeldrtre.FirstChild
                         Dim getname As String = xxeldrt.GetAttribute("Name")
@@ -67,11 +67,11 @@ Partial Public Class Form1
                             xy.InnerXml = xxeldrt.GetElementsByTagName("Propertysets").Item(0).OuterXml
                         End If
                         exportmanifest.DocumentElement.AppendChild(xy)
-                        exportfolderfiles(checknoeforlr.Tag)
+                        exportfolderfiles(firstnode.Tag)
                     End If
                 Else
-                    createlocalfolders(checknoeforlr.Tag)
-                    exportfolderfiles(checknoeforlr.Tag)
+                    createlocalfolders(firstnode.Tag)
+                    exportfolderfiles(firstnode.Tag)
                 End If
 
             End If
@@ -79,24 +79,24 @@ Partial Public Class Form1
 
             ' Passing exfilesversion makes the page include the Version elements that
             ' downloadversions reads.
-            Dim xxourint As XmlElement = xrouter.GetNextSearchPage(irauth, False, getheaders, False, False, exfilesversion)
-            If xxourint.GetAttribute("success") = "true" Then
+            Dim searchpage As XmlElement = xrouter.GetNextSearchPage(irauth, False, getheaders, False, False, exfilesversion)
+            If searchpage.GetAttribute("success") = "true" Then
                 ' Stored uppercased, so it can be compared with "TRUE".
-                exlastpage = xxourint.GetAttribute("LastPage").ToUpper
-                For Each xxnoe As XmlElement In xxourint.GetElementsByTagName("folder")
-                    Dim getname As String = xxnoe.GetAttribute("Name")
+                exlastpage = searchpage.GetAttribute("LastPage").ToUpper
+                For Each folderresult As XmlElement In searchpage.GetElementsByTagName("folder")
+                    Dim getname As String = folderresult.GetAttribute("Name")
                     ' A folder name ending in ".email" gets ".eml" appended, e.g. "x.email"
                     ' becomes "x.email.eml".
                     If getname.EndsWith(".email") Then getname = getname & ".eml"
-                    Dim getpath As String = xxnoe.GetAttribute("Path")
+                    Dim getpath As String = folderresult.GetAttribute("Path")
                     Dim xdom As String = getpath.Split("\")(1)
                     Dim xpath As String = getpath.Remove(0, xdom.Length + 1)
-                    Dim getdesc As String = xxnoe.GetAttribute("Description")
+                    Dim getdesc As String = folderresult.GetAttribute("Description")
                     'basic folder
                     Dim checkfolder As Boolean = True
                     ' The match ignores case; folders that match no node Tag are left out of the
                     ' manifest and get no local folder.
-                    If checknoeforlr.Text = "1" Then
+                    If firstnode.Text = "1" Then
                         checkfolder = False
                         For Each nod1 As TreeNode In exwhat.Nodes
                             Dim cp2check = CType(nod1.Tag, String)
@@ -115,16 +115,16 @@ Partial Public Class Form1
                         xy.SetAttribute("DomainName", xdom)
                         xy.SetAttribute("Path", replaceslashes(xpath))
                         xy.SetAttribute("Description", getdesc)
-                        xy.SetAttribute("FolderID", xxnoe.GetAttribute("FolderID"))
+                        xy.SetAttribute("FolderID", folderresult.GetAttribute("FolderID"))
                         If exfolderscp Then
-                            For Each psets As XmlElement In xxnoe.GetElementsByTagName("propertyset")
+                            For Each psets As XmlElement In folderresult.GetElementsByTagName("propertyset")
                                 Dim gett = psets.GetAttribute("Name")
                                 If Not psetlist.Items.Contains(gett) Then psetlist.Items.Add(gett)
                                 For Each rows1 As XmlElement In psets.GetElementsByTagName("propertyrow")
                                     savefoldermeta(rows1, exsaveloc & getpath, gett)
                                 Next
                             Next
-                            xy.InnerXml = xxnoe.GetElementsByTagName("Propertysets").Item(0).OuterXml
+                            xy.InnerXml = folderresult.GetElementsByTagName("Propertysets").Item(0).OuterXml
                         End If
                         exportmanifest.DocumentElement.AppendChild(xy)
                         'folder path
@@ -135,7 +135,7 @@ Partial Public Class Form1
                         End If
                     End If
                 Next
-                For Each h As XmlElement In xxourint.GetElementsByTagName("document")
+                For Each h As XmlElement In searchpage.GetElementsByTagName("document")
                     If Not exfiles Then Exit For
                     Dim ffname As String = h.GetAttribute("Name")
                     Dim ssname As String = ffname
@@ -258,10 +258,10 @@ Partial Public Class Form1
 
             Else
                 ' A failed page sets the message and ends the paging.
-                curmessage = "ERROR(SR):" & xxourint.GetAttribute("error")
+                curmessage = "ERROR(SR):" & searchpage.GetAttribute("error")
                 exlastpage = "TRUE"
             End If
-            xxourint = Nothing
+            searchpage = Nothing
         Catch ex As Exception
             curmessage = "ERROR(SR2):" & ex.Message
         Finally
@@ -366,18 +366,18 @@ Partial Public Class Form1
         Dim filecounter = 0
         ' -1 keeps the loop running until the first successful page supplies itemcount. The loop
         ' ends when the count of processed "d" elements equals that total.
-        Dim totiemcounter As Integer = -1
-        Dim currentpagge As Integer = 1
+        Dim totalitemcount As Integer = -1
+        Dim documentspage As Integer = 1
         Dim irrouter As New pririvik.Srv
         irrouter.Url = ircurrenturl
         Try
-            Do Until filecounter = totiemcounter
-                Dim xele As XmlElement = irrouter.GetDocumentsByPage(irauth, pririvikpath, "", currentpagge)
-                currentpagge += 1
+            Do Until filecounter = totalitemcount
+                Dim xele As XmlElement = irrouter.GetDocumentsByPage(irauth, pririvikpath, "", documentspage)
+                documentspage += 1
                 If xele.GetAttribute("success") = "true" Then
                     ' itemcount is the folder total, not the page size; later pages overwrite it
                     ' with the same value.
-                    totiemcounter = xele.GetAttribute("itemcount")
+                    totalitemcount = xele.GetAttribute("itemcount")
 
                     For Each h As XmlElement In xele.GetElementsByTagName("d")
                         filecounter += 1
@@ -538,7 +538,7 @@ Partial Public Class Form1
     ''' Writes one version to slocalfile. An existing file there is overwritten, unlike
     ''' downloadfile, which picks a new name.
     ''' </summary>
-    Private Sub downloadfileversion(irppaath As String, vnumber As String, slocalfile As String)
+    Private Sub downloadfileversion(serverpath As String, vnumber As String, slocalfile As String)
         Dim irrouter As New pririvik.Srv
         irrouter.Url = ircurrenturl
         Try
@@ -546,12 +546,12 @@ Partial Public Class Form1
             ' until the posted progress event is handled, since the next step overwrites them.
             If Not isunderfolder(exsaveloc & "\Versions", slocalfile) Then
                 curmessage = "ERROR(DV4): Local file is outside the export folder"
-                curitemexport = irppaath
+                curitemexport = serverpath
                 exportwork.ReportProgress(plfoldercount)
                 Thread.Sleep(100)
                 Return
             End If
-            Dim dlfile = irrouter.DownloadDocumentVersion(irauth, irppaath, vnumber)
+            Dim dlfile = irrouter.DownloadDocumentVersion(irauth, serverpath, vnumber)
             ' Anything other than a byte array means the download failed; GetDownloadInfo is then
             ' asked for the server's reason.
             If IsArray(dlfile) Then
@@ -568,38 +568,38 @@ Partial Public Class Form1
                 If My.Computer.FileSystem.FileExists(slocalfile) Then
                 Else
                     curmessage = "ERROR(DV3): Local file not found"
-                    curitemexport = irppaath
+                    curitemexport = serverpath
                     exportwork.ReportProgress(plfoldercount)
                     Thread.Sleep(100)
                 End If
             Else
                 'doc version was not downloaded
                 curmessage = "ERROR(DV): Unable to download file version"
-                Dim dlinfo = irrouter.GetDownloadInfo(irauth, irppaath)
+                Dim dlinfo = irrouter.GetDownloadInfo(irauth, serverpath)
                 If dlinfo.Attributes("success").Value.ToUpperInvariant <> "TRUE" Then
                     curmessage = "ERROR(DV): " & dlinfo.Attributes("error").Value
                 Else
                 End If
-                curitemexport = irppaath
+                curitemexport = serverpath
                 exportwork.ReportProgress(plfoldercount)
                 Thread.Sleep(100)
                 dlinfo = Nothing
             End If
         Catch ex As Exception
             curmessage = "ERROR(DV2): " & ex.Message
-            curitemexport = irppaath
+            curitemexport = serverpath
             exportwork.ReportProgress(plfoldercount)
             Thread.Sleep(100)
         End Try
     End Sub
     ''' <summary>
-    ''' Downloads one document to sabeloc. On success it records the final local name and path on
+    ''' Downloads one document to savelocation. On success it records the final local name and path on
     ''' the manifest element as LName and LPath. Elements without LPath are the documents that did
     ''' not reach disk.
     ''' </summary>
-    Private Sub downloadfile(irppaath As String, sabeloc As String, filenna As String, xnnooode5 As XmlElement, sizefile As Integer)
-        sabeloc = replaceslashes(sabeloc)
-        curmessage = "File: " & filenna
+    Private Sub downloadfile(serverpath As String, savelocation As String, displayname As String, manifestelement As XmlElement, sizefile As Integer)
+        savelocation = replaceslashes(savelocation)
+        curmessage = "File: " & displayname
         exportwork.ReportProgress(plfoldercount)
 
         Dim irrouter As New pririvik.Srv
@@ -607,26 +607,26 @@ Partial Public Class Form1
         Dim additionalsuffix As Integer = 1
         ' An existing file is never overwritten; a "(n)" prefix is stacked on instead. Example:
         ' "a.pdf" becomes "(1)a.pdf", and if that exists too, "(2)(1)a.pdf".
-        Do While My.Computer.FileSystem.FileExists(sabeloc)
-            Dim z1name = My.Computer.FileSystem.GetName(sabeloc)
-            Dim z2name = My.Computer.FileSystem.GetParentPath(sabeloc) & "\(" & additionalsuffix.ToString & ")" & z1name
-            sabeloc = z2name
+        Do While My.Computer.FileSystem.FileExists(savelocation)
+            Dim z1name = My.Computer.FileSystem.GetName(savelocation)
+            Dim z2name = My.Computer.FileSystem.GetParentPath(savelocation) & "\(" & additionalsuffix.ToString & ")" & z1name
+            savelocation = z2name
             additionalsuffix = additionalsuffix + 1
         Loop
 
         Try
             ' Checked after renaming, so the final name is the one tested against the Files
             ' folder.
-            If Not isunderfolder(exsaveloc & "\Files", sabeloc) Then
+            If Not isunderfolder(exsaveloc & "\Files", savelocation) Then
                 curmessage = "ERROR(D4): Local file is outside the export folder"
-                curitemexport = irppaath
+                curitemexport = serverpath
                 exportwork.ReportProgress(plfoldercount)
                 Thread.Sleep(100)
                 Return
             End If
-            Dim dfile = irrouter.DownloadDocument(irauth, irppaath)
+            Dim dfile = irrouter.DownloadDocument(irauth, serverpath)
             If IsArray(dfile) Then
-                Dim wdoc1 As FileStream = New FileStream(sabeloc, FileMode.Create, FileAccess.ReadWrite)
+                Dim wdoc1 As FileStream = New FileStream(savelocation, FileMode.Create, FileAccess.ReadWrite)
                 Dim bwdoc1 As BinaryWriter = New BinaryWriter(wdoc1)
                 Try
                     bwdoc1.Write(dfile)
@@ -637,35 +637,35 @@ Partial Public Class Form1
                 bwdoc1 = Nothing
                 wdoc1 = Nothing
                 ' LName and LPath are set only once the file is confirmed on disk.
-                If My.Computer.FileSystem.FileExists(sabeloc) Then
-                    Dim x88 As XmlElement = xnnooode5
+                If My.Computer.FileSystem.FileExists(savelocation) Then
+                    Dim x88 As XmlElement = manifestelement
                     If x88 Is Nothing Then
                     Else
-                        xnnooode5.SetAttribute("LName", My.Computer.FileSystem.GetName(sabeloc))
-                        xnnooode5.SetAttribute("LPath", replaceslashes(sabeloc))
+                        manifestelement.SetAttribute("LName", My.Computer.FileSystem.GetName(savelocation))
+                        manifestelement.SetAttribute("LPath", replaceslashes(savelocation))
                     End If
                 Else
                     curmessage = "ERROR(D3): Local file not found"
-                    curitemexport = irppaath
+                    curitemexport = serverpath
                     exportwork.ReportProgress(plfoldercount)
                     Thread.Sleep(100)
                 End If
             Else
                 'doc was not downloaded
                 curmessage = "ERROR(D): Unable to download file"
-                Dim dlinfo = irrouter.GetDownloadInfo(irauth, irppaath)
+                Dim dlinfo = irrouter.GetDownloadInfo(irauth, serverpath)
                 If dlinfo.Attributes("success").Value.ToUpperInvariant <> "TRUE" Then
                     curmessage = "ERROR(D): " & dlinfo.Attributes("error").Value
                 Else
                 End If
-                curitemexport = irppaath
+                curitemexport = serverpath
                 exportwork.ReportProgress(plfoldercount)
                 Thread.Sleep(100)
                 dlinfo = Nothing
             End If
         Catch ex As Exception
             curmessage = "ERROR(D2): " & ex.Message
-            curitemexport = irppaath
+            curitemexport = serverpath
             exportwork.ReportProgress(plfoldercount)
             Thread.Sleep(100)
         End Try

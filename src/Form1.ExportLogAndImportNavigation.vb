@@ -300,26 +300,26 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub deletefilesandfolders(ByVal foldernnn99 As String)
         Try
-            Dim dllflds As New pririvik.Srv
+            Dim deletesrv As New pririvik.Srv
 
-            dllflds.Url = ircurrenturl
-            Dim createdllf As XmlElement = dllflds.CreateDomain(irauth, "infoExport_Delete", False, True, "")
-            Dim dllfldr As String = "\infoExport_Delete\infoExportDeleted_" + foldernnn99 + "\"
+            deletesrv.Url = ircurrenturl
+            Dim createdllf As XmlElement = deletesrv.CreateDomain(irauth, "infoExport_Delete", False, True, "")
+            Dim deleteholder As String = "\infoExport_Delete\infoExportDeleted_" + foldernnn99 + "\"
 
-            createdllf = dllflds.CreateFolder(irauth, dllfldr)
+            createdllf = deletesrv.CreateFolder(irauth, deleteholder)
             If createdllf.GetAttribute("success") = "true" Then
                 Dim itscx As Integer = exportmanifest.GetElementsByTagName("folder").Count
                 If itscx > 0 And exfoldersdel Then
                     Dim wffds As New StreamWriter(exsaveloc + "\FoldersDeleted.txt", False)
                     Try
                         For Each fl As XmlElement In exportmanifest.GetElementsByTagName("folder")
-                            Dim shpatyy As String = fl.GetAttribute("DomainName") + fl.GetAttribute("Path")
+                            Dim manifestpath As String = fl.GetAttribute("DomainName") + fl.GetAttribute("Path")
                             ' Folder paths are DomainName plus Path, with a trailing backslash
                             ' dropped.
-                            If shpatyy.EndsWith("\") Then shpatyy = shpatyy.Remove(shpatyy.Length - 1, 1)
+                            If manifestpath.EndsWith("\") Then manifestpath = manifestpath.Remove(manifestpath.Length - 1, 1)
 
-                            Dim mvflddel As XmlElement = dllflds.Move(irauth, shpatyy, dllfldr)
-                            wffds.WriteLine(shpatyy)
+                            Dim mvflddel As XmlElement = deletesrv.Move(irauth, manifestpath, deleteholder)
+                            wffds.WriteLine(manifestpath)
 
                         Next
                     Finally
@@ -333,28 +333,28 @@ Partial Public Class Form1
                     Try
                         For Each fl As XmlElement In exportmanifest.GetElementsByTagName("document")
 
-                            Dim shpatyy As String = fl.GetAttribute("Path")
-                            Dim nmeeeav As String = fl.GetAttribute("Name")
+                            Dim manifestpath As String = fl.GetAttribute("Path")
+                            Dim manifestname As String = fl.GetAttribute("Name")
                             ' The name is cut from the end of the path to leave its parent. For
                             ' example, Path "\Docs\a.pdf" with Name "a.pdf" becomes "Docs\", and the
                             ' target is "\infoExport_Delete\infoExportDeleted_X\Docs\".
-                            shpatyy = shpatyy.Remove(shpatyy.Length - nmeeeav.Length, nmeeeav.Length)
-                            If shpatyy.StartsWith("\") Then shpatyy = shpatyy.Remove(0, 1)
-                            Dim odpt As String = fl.GetAttribute("DomainName") + "\" + shpatyy
-                            shpatyy = dllfldr & shpatyy
-                            Dim createpath As XmlElement = dllflds.CreateFolder(irauth, shpatyy)
+                            manifestpath = manifestpath.Remove(manifestpath.Length - manifestname.Length, manifestname.Length)
+                            If manifestpath.StartsWith("\") Then manifestpath = manifestpath.Remove(0, 1)
+                            Dim odpt As String = fl.GetAttribute("DomainName") + "\" + manifestpath
+                            manifestpath = deleteholder & manifestpath
+                            Dim createpath As XmlElement = deletesrv.CreateFolder(irauth, manifestpath)
 
-                            Dim shpatyysdg As String = odpt + nmeeeav
-                            Dim mvflddel As XmlElement = dllflds.Move(irauth, shpatyysdg, shpatyy)
+                            Dim movedocumentpath As String = odpt + manifestname
+                            Dim mvflddel As XmlElement = deletesrv.Move(irauth, movedocumentpath, manifestpath)
                             ' On a failed move, the path is retried with every ".eml" replaced by
                             ' ".email". The original path is logged whether or not either move
                             ' succeeded.
                             If mvflddel.GetAttribute("success").ToLower = "false" Then
-                                Dim shpatyysdgnm As String = shpatyysdg
-                                shpatyysdgnm = shpatyysdgnm.Replace(".eml", ".email")
-                                mvflddel = dllflds.Move(irauth, shpatyysdgnm, shpatyy)
+                                Dim movedocumentemailpath As String = movedocumentpath
+                                movedocumentemailpath = movedocumentemailpath.Replace(".eml", ".email")
+                                mvflddel = deletesrv.Move(irauth, movedocumentemailpath, manifestpath)
                             End If
-                            wffds.WriteLine(shpatyysdg)
+                            wffds.WriteLine(movedocumentpath)
 
 
                         Next
@@ -365,10 +365,10 @@ Partial Public Class Form1
 
                 ' This runs after both loops, so everything moved above is removed together with
                 ' the domain.
-                dllflds.DeleteDomain(irauth, "infoExport_Delete")
+                deletesrv.DeleteDomain(irauth, "infoExport_Delete")
 
             Else
-                curitemexport = dllfldr
+                curitemexport = deleteholder
                 curmessage = "ERROR(DEL): " + createdllf.GetAttribute("error")
 
                 exportwork.ReportProgress(plfoldercount)
@@ -641,14 +641,14 @@ Partial Public Class Form1
 
                         For Each fl As XmlElement In xxpfolderss.GetElementsByTagName("document")
 
-                            Dim shpatyy As String = fl.GetAttribute("Path")
-                            Dim nmeeeav As String = fl.GetAttribute("Name")
+                            Dim manifestpath As String = fl.GetAttribute("Path")
+                            Dim manifestname As String = fl.GetAttribute("Name")
 
-                            Dim odpt As String = Path.GetDirectoryName(shpatyy)
+                            Dim odpt As String = Path.GetDirectoryName(manifestpath)
 
 
-                            If shpatyy.EndsWith(nmeeeav & "\") Then
-                                odpt = shpatyy.Remove(shpatyy.Length - 1, 1)
+                            If manifestpath.EndsWith(manifestname & "\") Then
+                                odpt = manifestpath.Remove(manifestpath.Length - 1, 1)
                                 fl.SetAttribute("Path", odpt)
                             End If
 

@@ -358,14 +358,14 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub getfolderssearch(ByVal stype As String, irppaath As String)
+    Private Sub getfolderssearch(ByVal stype As String, serverpath As String)
         Dim searchstring1 As XmlDocument = New XmlDocument()
         searchstring1.LoadXml("<search/>")
         Dim xmlitem As XmlElement
         Try
             ' The Tag can be Nothing; the Try keeps that from throwing here. Backslashes become
             ' forward slashes only for the "ALL" folder path, and searchloc is sent unchanged.
-            irppaath = irppaath.Replace("\", "/")
+            serverpath = serverpath.Replace("\", "/")
         Catch ex As Exception
         End Try
 
@@ -382,7 +382,7 @@ Partial Public Class Form1
             searchstring1.DocumentElement.AppendChild(xmlitem)
             xmlitem = searchstring1.CreateElement("ITEM")
             xmlitem.SetAttribute("NAME", "FOLDER")
-            xmlitem.SetAttribute("VALUE", irppaath)
+            xmlitem.SetAttribute("VALUE", serverpath)
             searchstring1.DocumentElement.AppendChild(xmlitem)
         Else
             xmlitem = searchstring1.CreateElement("ITEM")
