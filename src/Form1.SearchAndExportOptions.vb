@@ -254,14 +254,14 @@ Partial Public Class Form1
                 sxml.DocumentElement.AppendChild(selm)
             End If
             'fire msg
+            ' The result tree is only replaced on a new search, before the server is asked, so a
+            ' failed search shows no earlier results; pages fetched later by nextPage are
+            ' appended to it, so it holds every page loaded so far.
             srestree = New TreeView
             srv = New pririvik.Srv
             srv.Url = ircurrenturl
             Dim relm As XmlElement = srv.Search(irauth, sxml.OuterXml, "DOCUMENTNAME", True)
             If relm.GetAttribute("success") = "true" Then
-                ' The result tree is only replaced on a new search; pages fetched later by
-                ' nextPage are appended to it, so it holds every page loaded so far.
-                srestree = New TreeView
                 ' Set before the first page is fetched, so if that call fails the list still
                 ' offers to load more.
                 reslastpage = "FALSE"
